@@ -1,0 +1,27 @@
+Partial Public Class frmResults
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Runs before FormClosed below, so the startup form is already closed when the backup choice
+    ''' is made. The event args are never used, so this handler never cancels closing.
+    ''' </summary>
+    Private Sub frmResults_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        frmstartup.Close()
+        Application.Exit()
+    End Sub
+
+    Private Sub frmResults_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' With backups on, the backup form is shown instead of exiting here.
+        If AutoBackup = True Then
+            ' Both flags are set before Show, so they are already in place when the backup form
+            ' loads.
+            AppClosing = True
+            AutoBackupInitiated = True
+            frmBackup.Show()
+        Else
+            ' Without a backup, closing this window ends the whole application.
+            Application.Exit()
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmSettings
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SelectAllAcronymsToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveAllAcronymsToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllAcronymsToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveAllAcronymsToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllDefinitionsToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllDefinitionsToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveAllDefinitionsToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveAllDefinitionsToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnBLloc As System.Windows.Forms.Button
+    Friend WithEvents btnWLloc As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents tabBackup As System.Windows.Forms.TabPage
+    Friend WithEvents btnBackup As System.Windows.Forms.Button
+    Friend WithEvents lblBackup As System.Windows.Forms.Label
+    Friend WithEvents boxAutoBack As System.Windows.Forms.CheckBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnBackLoc As System.Windows.Forms.Button
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents TabSearch2 As System.Windows.Forms.TabPage
+    Friend WithEvents boxConWords As System.Windows.Forms.CheckBox
+    Friend WithEvents boxChars As System.Windows.Forms.CheckBox
+    Friend WithEvents boxNumbers As System.Windows.Forms.CheckBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblBLloc As System.Windows.Forms.Label
+    Friend WithEvents lblWLloc As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents boxPlural As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents tabSkin As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbSkin As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSkin As System.Windows.Forms.Label
+    Friend WithEvents btnSkin As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents boxLowerCase As System.Windows.Forms.CheckBox
+    Friend WithEvents tabWeb As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+End Class

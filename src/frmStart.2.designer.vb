@@ -1,0 +1,4 @@
+Partial Class frmStart
+    Inherits System.Windows.Forms.Form
+
+End Class
