@@ -4,7 +4,8 @@
 Public Class frmBackupResults
     Private Sub frmBackupResults_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' During application shutdown, closing this window also closes the startup form and exits.
-        If AppClosing = True Then
+        ' Not again from the exit's own closing of this form, which Mono raises.
+        If AppClosing = True And e.CloseReason <> CloseReason.ApplicationExitCall Then
             frmstartup.Close()
             Application.Exit()
         End If

@@ -16,6 +16,36 @@ Public Class frmColor
     End Sub
 
     ''' <summary>
+    ''' With a colour chosen, the first instance in the Word document of each acronym marked Apply
+    ''' in the results table gets it (wdNoHighlight takes a highlight away). Closing without a
+    ''' choice leaves the document as it is.
+    ''' </summary>
+    Private Sub frmColor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        errorNum = 348 : userMessage = "Failed to highlight the acronyms" : errorSeverity = 3
+        Try
+            If HighLight Then
+                attachWord()
+                ' Word is brought into view unless the results table has a monitor of its own.
+                If Not TwoMonitors Then frmResults.WindowState = FormWindowState.Minimized
+                With frmResults.tblResults
+                    For i As Integer = 0 To .RowCount - 1
+                        Application.DoEvents()
+                        If .Item("AddRem", i).Value Is Apply And .Item("Acronym", i).Value <> Nothing Then
+                            objRange = oDoc.Range()
+                            If objRange.Find.Execute(FindText:=.Item("Acronym", i).Value, MatchCase:=True, MatchWholeWord:=True) Then
+                                objRange.HighlightColorIndex = HLColor
+                            End If
+                        End If
+                    Next
+                End With
+                objRange = Nothing
+            End If
+        Catch ex As Exception
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Both frames start hidden and disabled, so nothing is framed until a swatch is entered.
     ''' </summary>
     Private Sub frmColor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

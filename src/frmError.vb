@@ -10,6 +10,9 @@ Public Class frmError
     ''' exits the application, so this form is a terminal error screen.
     ''' </summary>
     Private Sub frmError_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Application.Exit closes every form, this one included, and Mono raises its closing events
+        ' again from there; the exit under way needs no second one.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         frmstartup.Close()
         Application.Exit()
     End Sub

@@ -5,7 +5,10 @@ Partial Public Class frmResults
     ''' Runs before FormClosed below, so the startup form is already closed when the backup choice
     ''' is made. The event args are never used, so this handler never cancels closing.
     ''' </summary>
-    Private Sub frmResults_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmResults_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Application.Exit closes every form, this one included, and Mono raises its closing events
+        ' again from there; the exit under way needs no second one.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         frmstartup.Close()
         Application.Exit()
     End Sub

@@ -331,6 +331,23 @@ Partial Public Class frmResults
     End Sub
 
     ''' <summary>
+    ''' Continue: frmResume inserts the Table of Acronyms and updates the lists.
+    ''' </summary>
+    Private Sub btnInsert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsert.Click
+        Me.Visible = False
+        frmResume.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Tbl_num keeps where frmResume puts the table, the number of the checked button: "1" at the
+    ''' end of the document, "2" at the cursor insertion point, "3" nowhere. RadioButton1 is checked
+    ''' by the designer, so "1" is set as the form is built.
+    ''' </summary>
+    Private Sub RadioButton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged
+        If sender.Checked Then Tbl_num = Strings.Right(sender.Name, 1)
+    End Sub
+
+    ''' <summary>
     ''' Save uses the already opened results file when there is one, and asks for a name only
     ''' otherwise.
     ''' </summary>

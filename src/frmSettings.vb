@@ -67,4 +67,5 @@ Partial Public Class frmSettings
     Dim FileName As String
     Dim strTemp4 As String
     Dim messageToDisplay As String
+    Dim newBuiltIn As Boolean
 End Class

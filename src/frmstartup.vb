@@ -10,7 +10,8 @@ Partial Public Class frmstartup
     ''' </summary>
     Private trialExpired As Boolean = False
     Private Sub frmstartup_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If trialExpired Then
+        ' Not again from the exit's own closing of this form, which Mono raises.
+        If trialExpired And e.CloseReason <> CloseReason.ApplicationExitCall Then
             Application.Exit()
         End If
     End Sub

@@ -1258,6 +1258,18 @@ exitSettings:
     End Sub
 
     ''' <summary>
+    ''' A results table opened from a saved file has no document yet. This attaches to the running
+    ''' Word and its active document, as the analysis does; when Word is not running or has no
+    ''' document open, the exception goes to the caller.
+    ''' </summary>
+    Sub attachWord()
+        If oDoc Is Nothing Then
+            objWord = Marshal.GetActiveObject("Word.Application")
+            oDoc = objWord.ActiveDocument
+        End If
+    End Sub
+
+    ''' <summary>
     ''' errorNum, userMessage and errorSeverity arrive ByRef and shadow the module variables of the
     ''' same names inside this routine.
     ''' </summary>

@@ -1,0 +1,68 @@
+Imports ElreFen
+
+Public Class AnalysisTests
+    Friend Const Text As String = "The National Aeronautics and Space Administration (NASA) works with the Federal Bureau of Investigation (FBI)."
+
+    ''' <summary>
+    ''' Opens the stand-in Word on the text and runs the analysis from frmStart.
+    ''' </summary>
+    Friend Shared Function Analyze(ByVal documentText As String) As DataGridView
+        Environment.SetEnvironmentVariable("WORD_DOCUMENT", Ui.Write("doc.txt", documentText & vbLf))
+        Ui.LoadSettings()
+        Ui.Forms.frmStart.Show()
+        Ui.Forms.frmStart.btnAnalyze.PerformClick()
+        Ui.Pump()
+        Return Ui.Forms.frmResults.tblResults
+    End Function
+
+    Friend Shared Function Rows(ByVal table As DataGridView) As List(Of String)
+        Dim all As New List(Of String)
+        For r As Integer = 0 To table.RowCount - 1
+            all.Add(table.Item("Acronym", r).Value & "=" & table.Item("Definition", r).Value & "/" & table.Item("Source", r).Value & "/" & (table.Item("Sel", r).Value = True))
+        Next
+        Return all
+    End Function
+
+    Friend Shared Function Row(ByVal table As DataGridView, ByVal acronym As String) As Integer
+        For r As Integer = 0 To table.RowCount - 1
+            If table.Item("Acronym", r).Value = acronym Then Return r
+        Next
+        Return -1
+    End Function
+
+    <Fact>
+    Public Sub AnalyzeFindsAcronymsAndTheirDefinitionsInTheDocument()
+        Ui.Run(
+            Sub()
+                Assert.Equal({"FBI=Federal Bureau of Investigation/Document/False", "NASA=National Aeronautics and Space Administration/Document/False"}, Rows(Analyze(Text)))
+                Assert.Equal("2 acronyms found", Ui.Forms.frmResults.lblAcr.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnalyzeWithNoDocumentOpenShowsTheErrorForm()
+        Ui.Run(
+            Sub()
+                Environment.SetEnvironmentVariable("WORD_DOCUMENT", Path.Combine(Ui.Folder, "missing.txt"))
+                Ui.LoadSettings()
+                Ui.Forms.frmStart.Show()
+                Ui.Forms.frmStart.btnAnalyze.PerformClick()
+                Ui.Pump()
+                Assert.NotNull(Ui.OpenForm("frmError"))
+                Assert.Null(Ui.OpenForm("frmStart"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WhiteListAndProjectListDefinitionsJoinTheDocumentOnes()
+        Ui.Run(
+            Sub()
+                Ui.Write("Whitelist.txt", "NASA,National Air Show%%% Inc." & vbCrLf)
+                Ui.Write("Blacklist.txt", "FBI" & vbCrLf)
+                Ui.Write("Settings.txt", "version,4.50.0.0" & vbCrLf & "False><NotDefined><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
+                         "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True" & vbCrLf & "Space><1><" & Ui.Folder)
+                Ui.Write("Space.txt", "NASA,National Aeronautics and Space Administration,Not A Space Agency" & vbCrLf)
+                Assert.Equal({"NASA=National Air Show, Inc./White List/True", "=National Aeronautics and Space Administration/Space" & vbCr & "Document/True", "=Not A Space Agency/Space/True"}, Rows(Analyze(Text)))
+            End Sub)
+    End Sub
+End Class
