@@ -147,7 +147,7 @@ Partial Class frmAddRemProj
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.White
         Me.ProjName.DefaultCellStyle = DataGridViewCellStyle3
         Me.ProjName.HeaderText = "Column2"
-        Me.ProjName.Name = "ProjName"
+        Me.ProjName.Name = "projName"
         Me.ProjName.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.ProjName.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.ProjName.Width = 5
@@ -169,7 +169,7 @@ Partial Class frmAddRemProj
         DataGridViewCellStyle5.SelectionBackColor = System.Drawing.Color.White
         Me.ProjLoc.DefaultCellStyle = DataGridViewCellStyle5
         Me.ProjLoc.HeaderText = "Column1"
-        Me.ProjLoc.Name = "ProjLoc"
+        Me.ProjLoc.Name = "projLoc"
         Me.ProjLoc.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.ProjLoc.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.ProjLoc.Width = 5

@@ -5,7 +5,7 @@ Partial Public Class frmResults
     ''' Appends an empty acronym row at the bottom of the table and gives it the default images,
     ''' list choice, shading and a definition count of zero.
     ''' </summary>
-    Private Sub AddNewAcronymToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem1.Click
+    Private Sub AddNewAcronymToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem1.Click, AddNewAcronymToolStripMenuItem.Click
         errorNum = 341 : userMessage = "" : errorSeverity = 3
 
         Dim tempCell As DataGridViewComboBoxCell
@@ -80,7 +80,7 @@ Partial Public Class frmResults
             tblResults.Item("DefNum", RowCount - 1).Value = "0"
 
             'set the cell focus
-            tblResults.CurrentCell = tblResults.Item("addrem", RowCount - 1)
+            tblResults.CurrentCell = tblResults.Item("AddRem", RowCount - 1)
 
         Catch ex As Exception
             'Call error-handling routine
@@ -91,10 +91,10 @@ Partial Public Class frmResults
 
     End Sub 'addnewacronymtoolstripmenuitem1 click
 
-    Private Sub AddNewAcronymToolStripMenuItem1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem1.MouseLeave
+    Private Sub AddNewAcronymToolStripMenuItem1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem1.MouseLeave, AddNewAcronymToolStripMenuItem.MouseLeave
     End Sub
 
-    Private Sub AddNewAcronymToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewAcronymToolStripMenuItem1.MouseMove
+    Private Sub AddNewAcronymToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewAcronymToolStripMenuItem1.MouseMove, AddNewAcronymToolStripMenuItem.MouseMove
     End Sub
 
     ''' <summary>
@@ -104,7 +104,7 @@ Partial Public Class frmResults
     ''' "3" covers rows 5 to 7; the new row goes in at 8, DefNum becomes "4" and the new row's
     ''' DefCount is "4".
     ''' </summary>
-    Private Sub AddNewDefinitionToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem1.Click
+    Private Sub AddNewDefinitionToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem1.Click, AddNewDefinitionToolStripMenuItem.Click
         errorNum = 342 : userMessage = "" : errorSeverity = 3
 
         Dim TempColor As Color
@@ -265,11 +265,11 @@ Partial Public Class frmResults
 
     End Sub
 
-    Private Sub AddNewDefinitionToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem1.MouseLeave
+    Private Sub AddNewDefinitionToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem1.MouseLeave, AddNewDefinitionToolStripMenuItem.MouseLeave
 
     End Sub
 
-    Private Sub AddNewDefinitionToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewDefinitionToolStripMenuItem1.MouseMove
+    Private Sub AddNewDefinitionToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewDefinitionToolStripMenuItem1.MouseMove, AddNewDefinitionToolStripMenuItem.MouseMove
 
     End Sub
 
@@ -348,8 +348,8 @@ Partial Public Class frmResults
     End Sub
 
     ''' <summary>
-    ''' Save uses the already opened results file when there is one, and asks for a name only
-    ''' otherwise.
+    ''' Save uses the already opened results file when there is one (saveDocName), and asks for a
+    ''' name only otherwise.
     ''' </summary>
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
 
@@ -388,7 +388,7 @@ Partial Public Class frmResults
             SaveFileDialog1.FileName = SaveSrt + "dat"
 
             If savedDocOpened Then
-                myFName = CStr(savedDocOpened)
+                myFName = saveDocName
                 Call saveFile(doc, myFName)
 
             Else

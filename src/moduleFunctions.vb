@@ -520,8 +520,10 @@ exitSettings:
             Dim savedDoc As String
             ' lettLen is a Short, so a document name longer than 32767 characters overflows here.
             ' The outer Catch then reports that the table cannot be saved.
-            lettLen = (Len(doc))
-            savedDoc = doc
+            ' The signature is of the name that the header below holds: once a saved table has been
+            ' opened, that is the saved file's own name.
+            savedDoc = If(savedDocOpened, savedFileName, doc)
+            lettLen = Len(savedDoc)
             For xxx = 0 To lettLen - 1
                 'Update the screen and orange the label
                 Application.DoEvents()
@@ -775,7 +777,7 @@ exitSettings:
             MsgBox("The file is not valid")
         Else
             savedDocOpened = True
-            saveDocName = doc
+            saveDocName = savedFileName
 
             errorNum = 748
 

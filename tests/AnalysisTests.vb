@@ -12,6 +12,8 @@ Public Class AnalysisTests
         Ui.Forms.frmStart.Show()
         Ui.Forms.frmStart.btnAnalyze.PerformClick()
         Ui.Pump()
+        ' The analysis turns the error page on once it reaches the document.
+        openErrorPage = False
         Return Ui.Forms.frmResults.tblResults
     End Function
 

@@ -73,6 +73,25 @@ Friend Class Ui
         Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = name And f.Visible)
     End Function
 
+    ''' <summary>
+    ''' Raises a control's event as a user's action would, through its protected On... method.
+    ''' </summary>
+    Public Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
+        Dim found As MethodInfo = target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing)
+        found.Invoke(target, {args})
+    End Sub
+
+    ''' <summary>
+    ''' Types text into a grid cell and leaves it, as a user does.
+    ''' </summary>
+    Public Shared Sub Type(ByVal table As DataGridView, ByVal column As String, ByVal row As Integer, ByVal text As String)
+        table.CurrentCell = table.Item(column, row)
+        table.BeginEdit(True)
+        table.EditingControl.Text = text
+        table.EndEdit()
+        Pump(50)
+    End Sub
+
     Public Shared Function Write(ByVal name As String, ByVal text As String) As String
         Dim file As String = Path.Combine(Folder, name)
         IO.File.WriteAllText(file, text)
@@ -88,7 +107,7 @@ Friend Class Ui
     ''' at that path in the working folder records that the page was opened.
     ''' </summary>
     Public Shared Sub ExpectPage(ByVal url As String)
-        Dim file As String = Path.Combine(Folder, url.Replace("://", "/"))
+        Dim file As String = Path.Combine(Folder, url.Replace("//", "/"))
         Directory.CreateDirectory(Path.GetDirectoryName(file))
         IO.File.WriteAllText(file, "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & Path.Combine(Folder, "opened.txt") & """" & vbLf)
         Process.Start("chmod", "+x """ & file & """").WaitForExit()
