@@ -283,7 +283,8 @@ Partial Public Class frmSettings
         End Try
     End Sub
 
-    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDAok.Click, btnACok.Click, btnDBok.Click, btnWSok.Click, btnMok.Click
+        applySettings("OK")
         Me.Close()
     End Sub
     Private Sub SelectAllAcronymsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllAcronymsToolStripMenuItem.Click

@@ -55,10 +55,10 @@ Friend Class Ui
     End Sub
 
     ''' <summary>
-    ''' Loads the settings as frmstartup's Load does.
+    ''' Runs frmstartup's Load, which loads the settings; its Shown, the licence check, is left out.
     ''' </summary>
     Public Shared Sub LoadSettings()
-        getSettings(AutoBackup, BackupLoc, Bdate, Btime, UseNumber, UseSecialChars, UseArticles, UsePlural, UseLower, BL, BLloc, WL, WLloc, DS, Projects, Skin, SearchEngine, BuiltInProjects, FirstUse, Cap)
+        Raise(Forms.frmstartup, "OnLoad", EventArgs.Empty)
     End Sub
 
     Public Shared Sub Pump(Optional ByVal milliseconds As Integer = 200)
