@@ -585,4 +585,30 @@ Partial Public Class frmSettings
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Switches the row between Apply and Cancel and greys or restores its acronym; the update keeps
+    ''' only Apply rows, so this is how an acronym leaves the Black List.
+    ''' </summary>
+    Private Sub tableBlack_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tableBlack.CellClick
+        errorNum = 265
+        userMessage = ""
+        errorSeverity = 2
+
+        Try
+            If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
+                If tableBlack.Columns(e.ColumnIndex).Name = "AddRem" Then
+                    If tableBlack("AddRem", e.RowIndex).Value Is Apply Then
+                        tableBlack("AddRem", e.RowIndex).Value = Cancel
+                        tableBlack("Acronym", e.RowIndex).Style.ForeColor = Color.Gray
+                    ElseIf tableBlack("AddRem", e.RowIndex).Value Is Cancel Then
+                        tableBlack("AddRem", e.RowIndex).Value = Apply
+                        tableBlack("Acronym", e.RowIndex).Style.ForeColor = Color.Black
+                    End If
+                End If
+            End If
+        Catch ex As Exception
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
+        End Try
+    End Sub
+
 End Class

@@ -251,11 +251,11 @@ Partial Public Class frmSettings
         End If
     End Sub
 
-    Private Sub EditToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem1.MouseLeave
+    Private Sub EditToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem1.MouseLeave, EditToolStripMenuItem2.MouseLeave
 
     End Sub
 
-    Private Sub EditToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EditToolStripMenuItem1.MouseMove
+    Private Sub EditToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EditToolStripMenuItem1.MouseMove, EditToolStripMenuItem2.MouseMove
 
     End Sub
 
@@ -298,11 +298,11 @@ Partial Public Class frmSettings
         End Try
     End Sub
 
-    Private Sub AddNewAcronymToolStripMenuItem2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem2.MouseLeave
+    Private Sub AddNewAcronymToolStripMenuItem2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem2.MouseLeave, AddNewAcronymToolStripMenuItem5.MouseLeave
 
     End Sub
 
-    Private Sub AddNewAcronymToolStripMenuItem2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewAcronymToolStripMenuItem2.MouseMove
+    Private Sub AddNewAcronymToolStripMenuItem2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewAcronymToolStripMenuItem2.MouseMove, AddNewAcronymToolStripMenuItem5.MouseMove
 
     End Sub
 
@@ -387,11 +387,11 @@ Partial Public Class frmSettings
         End Try
     End Sub
 
-    Private Sub AddNewDefinitionToolStripMenuItem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem.MouseLeave
+    Private Sub AddNewDefinitionToolStripMenuItem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem.MouseLeave, AddNewDefinitionToolStripMenuItem3.MouseLeave
 
     End Sub
 
-    Private Sub AddNewDefinitionToolStripMenuItem_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewDefinitionToolStripMenuItem.MouseMove
+    Private Sub AddNewDefinitionToolStripMenuItem_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewDefinitionToolStripMenuItem.MouseMove, AddNewDefinitionToolStripMenuItem3.MouseMove
 
     End Sub
 
@@ -435,11 +435,11 @@ Partial Public Class frmSettings
         End Try
     End Sub
 
-    Private Sub SelectAllAcronymsToolStripMenuItem2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllAcronymsToolStripMenuItem2.MouseLeave
+    Private Sub SelectAllAcronymsToolStripMenuItem2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllAcronymsToolStripMenuItem2.MouseLeave, SelectAllAcronymsToolStripMenuItem5.MouseLeave
 
     End Sub
 
-    Private Sub SelectAllAcronymsToolStripMenuItem2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SelectAllAcronymsToolStripMenuItem2.MouseMove
+    Private Sub SelectAllAcronymsToolStripMenuItem2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SelectAllAcronymsToolStripMenuItem2.MouseMove, SelectAllAcronymsToolStripMenuItem5.MouseMove
 
     End Sub
 
@@ -476,11 +476,11 @@ Partial Public Class frmSettings
         End Try
     End Sub
 
-    Private Sub RemoveAllAcronymsToolStripMenuItem2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllAcronymsToolStripMenuItem2.MouseLeave
+    Private Sub RemoveAllAcronymsToolStripMenuItem2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllAcronymsToolStripMenuItem2.MouseLeave, RemoveAllAcronymsToolStripMenuItem5.MouseLeave
 
     End Sub
 
-    Private Sub RemoveAllAcronymsToolStripMenuItem2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RemoveAllAcronymsToolStripMenuItem2.MouseMove
+    Private Sub RemoveAllAcronymsToolStripMenuItem2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RemoveAllAcronymsToolStripMenuItem2.MouseMove, RemoveAllAcronymsToolStripMenuItem5.MouseMove
 
     End Sub
 

@@ -58,11 +58,11 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub SelectAllDefinitionsToolStripMenuItem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllDefinitionsToolStripMenuItem.MouseLeave
+    Private Sub SelectAllDefinitionsToolStripMenuItem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllDefinitionsToolStripMenuItem.MouseLeave, SelectAllDefinitionsToolStripMenuItem3.MouseLeave
 
     End Sub
 
-    Private Sub SelectAllDefinitionsToolStripMenuItem_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SelectAllDefinitionsToolStripMenuItem.MouseMove
+    Private Sub SelectAllDefinitionsToolStripMenuItem_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SelectAllDefinitionsToolStripMenuItem.MouseMove, SelectAllDefinitionsToolStripMenuItem3.MouseMove
 
     End Sub
 
@@ -96,11 +96,11 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub RemoveAllDefinitionsToolStripMenuItem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllDefinitionsToolStripMenuItem.MouseLeave
+    Private Sub RemoveAllDefinitionsToolStripMenuItem_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllDefinitionsToolStripMenuItem.MouseLeave, RemoveAllDefinitionsToolStripMenuItem3.MouseLeave
 
     End Sub
 
-    Private Sub RemoveAllDefinitionsToolStripMenuItem_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RemoveAllDefinitionsToolStripMenuItem.MouseMove
+    Private Sub RemoveAllDefinitionsToolStripMenuItem_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RemoveAllDefinitionsToolStripMenuItem.MouseMove, RemoveAllDefinitionsToolStripMenuItem3.MouseMove
 
     End Sub
 
@@ -146,11 +146,11 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub AddNewAcronymToolStripMenuItem3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem3.MouseLeave
+    Private Sub AddNewAcronymToolStripMenuItem3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem3.MouseLeave, AddNewAcronymToolStripMenuItem4.MouseLeave
 
     End Sub
 
-    Private Sub AddNewAcronymToolStripMenuItem3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewAcronymToolStripMenuItem3.MouseMove
+    Private Sub AddNewAcronymToolStripMenuItem3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewAcronymToolStripMenuItem3.MouseMove, AddNewAcronymToolStripMenuItem4.MouseMove
     End Sub
 
     ''' <summary>
@@ -236,11 +236,11 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub AddNewDefinitionToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem1.MouseLeave
+    Private Sub AddNewDefinitionToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem1.MouseLeave, AddNewDefinitionToolStripMenuItem2.MouseLeave
 
     End Sub
 
-    Private Sub AddNewDefinitionToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewDefinitionToolStripMenuItem1.MouseMove
+    Private Sub AddNewDefinitionToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddNewDefinitionToolStripMenuItem1.MouseMove, AddNewDefinitionToolStripMenuItem2.MouseMove
 
     End Sub
 
@@ -292,11 +292,11 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub SelectAllAcronymsToolStripMenuItem3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllAcronymsToolStripMenuItem3.MouseLeave
+    Private Sub SelectAllAcronymsToolStripMenuItem3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllAcronymsToolStripMenuItem3.MouseLeave, SelectAllAcronymsToolStripMenuItem4.MouseLeave
 
     End Sub
 
-    Private Sub SelectAllAcronymsToolStripMenuItem3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SelectAllAcronymsToolStripMenuItem3.MouseMove
+    Private Sub SelectAllAcronymsToolStripMenuItem3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SelectAllAcronymsToolStripMenuItem3.MouseMove, SelectAllAcronymsToolStripMenuItem4.MouseMove
 
     End Sub
 
@@ -338,11 +338,11 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub RemoveAllAcronymsToolStripMenuItem3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllAcronymsToolStripMenuItem3.MouseLeave
+    Private Sub RemoveAllAcronymsToolStripMenuItem3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllAcronymsToolStripMenuItem3.MouseLeave, RemoveAllAcronymsToolStripMenuItem4.MouseLeave
 
     End Sub
 
-    Private Sub RemoveAllAcronymsToolStripMenuItem3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RemoveAllAcronymsToolStripMenuItem3.MouseMove
+    Private Sub RemoveAllAcronymsToolStripMenuItem3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RemoveAllAcronymsToolStripMenuItem3.MouseMove, RemoveAllAcronymsToolStripMenuItem4.MouseMove
 
     End Sub
 
@@ -382,11 +382,11 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub SelectAllDefinitionsToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllDefinitionsToolStripMenuItem1.MouseLeave
+    Private Sub SelectAllDefinitionsToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllDefinitionsToolStripMenuItem1.MouseLeave, SelectAllDefinitionsToolStripMenuItem2.MouseLeave
 
     End Sub
 
-    Private Sub SelectAllDefinitionsToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SelectAllDefinitionsToolStripMenuItem1.MouseMove
+    Private Sub SelectAllDefinitionsToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SelectAllDefinitionsToolStripMenuItem1.MouseMove, SelectAllDefinitionsToolStripMenuItem2.MouseMove
 
     End Sub
 
@@ -425,11 +425,11 @@ Partial Public Class frmSettings
 
     End Sub
 
-    Private Sub RemoveAllDefinitionsToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllDefinitionsToolStripMenuItem1.MouseLeave
+    Private Sub RemoveAllDefinitionsToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllDefinitionsToolStripMenuItem1.MouseLeave, RemoveAllDefinitionsToolStripMenuItem2.MouseLeave
 
     End Sub
 
-    Private Sub RemoveAllDefinitionsToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RemoveAllDefinitionsToolStripMenuItem1.MouseMove
+    Private Sub RemoveAllDefinitionsToolStripMenuItem1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RemoveAllDefinitionsToolStripMenuItem1.MouseMove, RemoveAllDefinitionsToolStripMenuItem2.MouseMove
 
     End Sub
 

@@ -589,4 +589,195 @@ Partial Public Class frmSettings
             treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
         End Try
     End Sub
+
+    Private Sub tableProject_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tableProject.CellValueChanged
+        errorNum = 266
+        userMessage = ""
+        errorSeverity = 2
+        Try
+            ' Only edits made by the user: code that fills the grid sets aut.
+            If Not aut Then
+                If tableProject.Columns(e.ColumnIndex).Name = "SelP" Then
+                    ' A definition without text can't be ticked.
+                    If tableProject("DefinitionP", e.RowIndex).Value <> Nothing Then
+                        tableProject("SelP", e.RowIndex).ReadOnly = False
+                    Else
+                        tableProject("SelP", e.RowIndex).ReadOnly = True
+                        tableProject("SelP", e.RowIndex).Value = False
+                        tableProject("SelP", e.RowIndex).ReadOnly = False
+                    End If
+                    ' The definition's acronym row lies DefCountP - 1 rows above it; its colour
+                    ' follows the tick only while that acronym is applied.
+                    If tableProject("AddRemP", e.RowIndex - Math.Max(strToInt(tableProject("DefCountP", e.RowIndex).Value), 1) + 1).Value Is Apply Then
+                        If tableProject("SelP", e.RowIndex).Value = True Then
+                            tableProject("DefinitionP", e.RowIndex).Style.ForeColor = Color.Black
+                        ElseIf tableProject("SelP", e.RowIndex).Value = False Then
+                            tableProject("DefinitionP", e.RowIndex).Style.ForeColor = Color.Gray
+                        End If
+                    End If
+                ElseIf tableProject.Columns(e.ColumnIndex).Name = "AcronymP" Then
+                    ' The sort key mirrors the acronym typed on this row.
+                    tableProject("sortAcronymP", e.RowIndex).Value = tableProject("AcronymP", e.RowIndex).Value
+                ElseIf tableProject.Columns(e.ColumnIndex).Name = "DefinitionP" Then
+                    ' A definition row takes the previous row's sort key plus "1", so sorting keeps
+                    ' each group under its acronym.
+                    If tableProject("sortAcronymP", e.RowIndex).Value = "" And Not e.RowIndex = 0 Then
+                        tableProject("sortAcronymP", e.RowIndex).Value = tableProject("sortAcronymP", e.RowIndex - 1).Value & "1"
+                    End If
+                End If
+            End If
+        Catch ex As Exception
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
+        End Try
+    End Sub
+
+    Private Sub tableProject_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tableProject.CurrentCellDirtyStateChanged
+        If tableProject.IsCurrentCellDirty Then
+            ' Commits a tick at once, so CellValueChanged fires on the click.
+            tableProject.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End If
+    End Sub
+
+    Private Sub AddNewAcronymToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem4.Click, AddNewAcronymToolStripMenuItem5.Click
+        errorNum = 267
+        userMessage = ""
+        errorSeverity = 2
+        Try
+            tableProject.AllowUserToAddRows = True
+            tableProject.Rows.Add()
+            tableProject.AllowUserToAddRows = False
+            Dim Count As Integer = tableProject.RowCount
+            tableProject("AddRemP", Count - 1).Value = Apply
+            ' Band colour alternates per acronym; adding a definition relies on it.
+            ProjNum += 1
+            EvOdd = ProjNum Mod 2
+            If EvOdd = 0 Then
+                col = Color.White
+            Else
+                col = Color.Lavender
+            End If
+            For c = 0 To 6
+                Application.DoEvents()
+                tableProject.Rows(Count - 1).Cells(c).Style.BackColor = col
+            Next
+            tableProject("DefCountP", Count - 1).Value = "0"
+            tableProject("DefNumP", Count - 1).Value = "0"
+            tableProject.CurrentCell = tableProject("AddRemP", Count - 1)
+        Catch ex As Exception
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds a definition row at the end of the group that holds the current cell: the rows of one
+    ''' acronym share a band colour, so the first row below with another colour ends it.
+    ''' </summary>
+    Private Sub AddNewDefinitionToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewDefinitionToolStripMenuItem2.Click, AddNewDefinitionToolStripMenuItem3.Click
+        errorNum = 268
+        userMessage = ""
+        errorSeverity = 2
+        Try
+            If tableProject.RowCount = 0 Then Exit Sub
+            tableProject.AllowUserToAddRows = False
+            Dim Num As Integer = tableProject.CurrentRow.Index
+            Dim StartClr As Color = tableProject.CurrentCell.Style.BackColor
+            Dim Count As Integer = tableProject.RowCount
+            Dim Loc As Integer
+            For i As Integer = 1 To 19
+                Application.DoEvents()
+                If Num + i = Count Then
+                    Loc = Count
+                    tableProject.Rows.Add()
+                    Exit For
+                ElseIf tableProject.Rows(Num + i).Cells("AddRemP").Style.BackColor <> StartClr Then
+                    Loc = Num + i
+                    tableProject.Rows.Insert(Loc)
+                    Exit For
+                End If
+            Next i
+            For c = 0 To 6
+                Application.DoEvents()
+                tableProject.Rows(Loc).Cells(c).Style.BackColor = StartClr
+            Next
+            tableProject("AddRemP", Loc).Value = Blank
+            tableProject("AcronymP", Loc).ReadOnly = True
+            ' Up from the current row, at most DefMax rows, to the acronym's own row.
+            For x As Integer = Num To Num - DefMax + 1 Step -1
+                errorNum = 269
+                If tableProject("AddRemP", x).Value Is Apply Or tableProject("AddRemP", x).Value Is Cancel Then
+                    If tableProject("DefNumP", x).Value = "0" Then
+                        tableProject("DefNumP", x).Value = "1"
+                        tableProject("DefCountP", x).Value = "1"
+                        tableProject("DefCountP", Loc).Value = "2"
+                    Else
+                        tableProject("DefNumP", x).Value = CStr(strToInt(tableProject("DefNumP", x).Value) + 1)
+                        tableProject("DefCountP", Loc).Value = tableProject("DefNumP", x).Value
+                    End If
+                    Exit For
+                End If
+            Next
+            tableProject.CurrentCell = tableProject("DefinitionP", Loc)
+        Catch ex As Exception
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Select All Acronyms applies every acronym again, each definition black or grey by its tick;
+    ''' Remove All Acronyms cancels them and greys their definitions, keeping the ticks.
+    ''' </summary>
+    Private Sub SelectAllAcronymsToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllAcronymsToolStripMenuItem4.Click, SelectAllAcronymsToolStripMenuItem5.Click, RemoveAllAcronymsToolStripMenuItem4.Click, RemoveAllAcronymsToolStripMenuItem5.Click
+        errorNum = 270
+        userMessage = ""
+        errorSeverity = 2
+        Dim keep As Boolean = sender Is SelectAllAcronymsToolStripMenuItem4 Or sender Is SelectAllAcronymsToolStripMenuItem5
+        Try
+            tableProject.Visible = False
+            aut = True
+            For i As Integer = 0 To tableProject.RowCount - 1
+                If tableProject("AddRemP", i).Value Is If(keep, Cancel, Apply) Then
+                    tableProject("AddRemP", i).Value = If(keep, Apply, Cancel)
+                    tableProject("AcronymP", i).Style.ForeColor = If(keep, Color.Black, Color.Gray)
+                    For j As Integer = 0 To Math.Max(strToInt(tableProject("DefNumP", i).Value), 1) - 1
+                        Application.DoEvents()
+                        tableProject("DefinitionP", i + j).Style.ForeColor = If(keep And tableProject("SelP", i + j).Value = True, Color.Black, Color.Gray)
+                    Next
+                End If
+            Next
+            aut = False
+            tableProject.Visible = True
+        Catch ex As Exception
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Ticks (Select All) or unticks (Remove All) every definition row; a ticked one turns black
+    ''' only while its acronym, DefCountP - 1 rows above, is applied.
+    ''' </summary>
+    Private Sub SelectAllDefinitionsToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllDefinitionsToolStripMenuItem2.Click, SelectAllDefinitionsToolStripMenuItem3.Click, RemoveAllDefinitionsToolStripMenuItem2.Click, RemoveAllDefinitionsToolStripMenuItem3.Click
+        errorNum = 271
+        userMessage = ""
+        errorSeverity = 2
+        Dim tick As Boolean = sender Is SelectAllDefinitionsToolStripMenuItem2 Or sender Is SelectAllDefinitionsToolStripMenuItem3
+        Try
+            tableProject.Visible = False
+            aut = True
+            For i As Integer = 0 To tableProject.RowCount - 1
+                Application.DoEvents()
+                If strToInt(tableProject("DefCountP", i).Value) > 0 Then
+                    tableProject("SelP", i).Value = tick
+                    If Not tick Then
+                        tableProject("DefinitionP", i).Style.ForeColor = Color.Gray
+                    ElseIf tableProject("AddRemP", i - strToInt(tableProject("DefCountP", i).Value) + 1).Value Is Apply Then
+                        tableProject("DefinitionP", i).Style.ForeColor = Color.Black
+                    End If
+                End If
+            Next
+            aut = False
+            tableProject.Visible = True
+        Catch ex As Exception
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
+        End Try
+    End Sub
 End Class
