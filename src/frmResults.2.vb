@@ -3,7 +3,8 @@ Partial Public Class frmResults
 
     ''' <summary>
     ''' Runs before FormClosed below, so the startup form is already closed when the backup choice
-    ''' is made. The event args are never used, so this handler never cancels closing.
+    ''' is made. The event args are read only for the close reason, so this handler never cancels
+    ''' closing.
     ''' </summary>
     Private Sub frmResults_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Application.Exit closes every form, this one included, and Mono raises its closing events

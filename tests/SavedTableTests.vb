@@ -35,4 +35,28 @@ Public Class SavedTableTests
                 Assert.Equal(0, Ui.Forms.frmResults.tblResults.RowCount)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub FindInATableOpenedFromAFileAttachesToTheRunningWord()
+        Ui.Run(
+            Sub()
+                AnalysisTests.Analyze(AnalysisTests.Text)
+                Dim saved As String = Path.Combine(Ui.Folder, "table.dat")
+                saveFile(doc, saved)
+                oDoc = Nothing
+                objWord = Nothing
+                Environment.SetEnvironmentVariable("WORD_DOCUMENT", Ui.Write("other.txt", "Only the FBI here." & vbLf))
+                openFile(saved)
+                Dim table As DataGridView = Ui.Forms.frmResults.tblResults
+                Dim report As New StringWriter()
+                Dim standardError As TextWriter = Console.Error
+                Console.SetError(report)
+                Try
+                    Ui.Raise(table, "OnCellClick", New DataGridViewCellEventArgs(table.Columns("Find").Index, AnalysisTests.Row(table, "FBI")))
+                Finally
+                    Console.SetError(standardError)
+                End Try
+                Assert.Equal("Word: selection at 9-12: FBI" & Environment.NewLine, report.ToString())
+            End Sub)
+    End Sub
 End Class

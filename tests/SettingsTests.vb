@@ -153,4 +153,21 @@ Public Class SettingsTests
                 Assert.StartsWith("Error in Connection", Ui.Forms.frmNewVer.lblError.Text)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub LiteUsersAreOfferedThePROEditionsOrderPage()
+        Ui.Run(
+            Sub()
+                Ui.LoadSettings()
+                Lite = True
+                Ui.Forms.frmStart.Show()
+                Ui.Forms.frmStart.BackupDatabaseToolStripMenuItem.PerformClick()
+                Ui.Pump(50)
+                Assert.NotNull(Ui.OpenForm("frmBuyPRO"))
+                Ui.ExpectPage("http://www.product-site.example/order.html")
+                Ui.Forms.frmBuyPRO.btnOrder.PerformClick()
+                Assert.EndsWith("http://www.product-site.example/order.html", Ui.PageOpened())
+                Assert.Null(Ui.OpenForm("frmBuyPRO"))
+            End Sub)
+    End Sub
 End Class
