@@ -59,19 +59,16 @@ Partial Public Class frmResume
             sbr3.Minimum = 0
             sbr3.Maximum = 100
             gap = 0
-            showProgress(0)
 
             '--------------------------------
             'The Table of Acronyms: each acronym marked Apply, with its ticked definitions
             '--------------------------------
             errorNum = 380
             AcrTable = "Table of Acronyms" & vbCr
-            AcrFinal = 0
             With frmResults.tblResults
                 For Temp1 = 0 To .RowCount - 1
                     Application.DoEvents()
                     If .Item("AddRem", Temp1).Value Is Apply And .Item("Acronym", Temp1).Value <> Nothing Then
-                        AcrFinal += 1
                         strTemp = .Item("Acronym", Temp1).Value
                         DoneFlag = False
                         ' The acronym's definitions are on its own row and the DefNum - 1 rows
