@@ -62,12 +62,7 @@ Public Class frmAddRemProj
                 strTemp2 = FolderBrowser.SelectedPath
                 ' Enabling the apply buttons on frmSettings lets the change be saved there.
                 ' PLchanged also makes closing this dialog write the settings file.
-                frmSettings.btnDAapply.Enabled = True
-                frmSettings.btnACapply.Enabled = True
-                frmSettings.btnWSapply.Enabled = True
-                frmSettings.btnDBapply.Enabled = True
-                frmSettings.btnMapply.Enabled = True
-                changesMade = True
+                frmSettings.markChanged()
                 PLchanged = True
                 ' The name is now added, so closing no longer asks about an unadded name.
                 txtAddProj_changed = False
@@ -322,12 +317,7 @@ check:      Me.Opacity = 0.9
                     End If
                 Next
 
-                frmSettings.btnDAapply.Enabled = True
-                frmSettings.btnACapply.Enabled = True
-                frmSettings.btnWSapply.Enabled = True
-                frmSettings.btnDBapply.Enabled = True
-                frmSettings.btnMapply.Enabled = True
-                changesMade = True
+                frmSettings.markChanged()
                 PLchanged = True
             End If
             Me.Opacity = 1
@@ -445,12 +435,7 @@ check:      Dim FolderBrowser As New FolderBrowserDialog
                         End If
                     End If
                 Next
-                frmSettings.btnDAapply.Enabled = True
-                frmSettings.btnACapply.Enabled = True
-                frmSettings.btnWSapply.Enabled = True
-                frmSettings.btnDBapply.Enabled = True
-                frmSettings.btnMapply.Enabled = True
-                changesMade = True
+                frmSettings.markChanged()
                 PLchanged = True
             End If
 

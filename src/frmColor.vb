@@ -31,8 +31,7 @@ Public Class frmColor
                     For i As Integer = 0 To .RowCount - 1
                         Application.DoEvents()
                         If .Item("AddRem", i).Value Is Apply And .Item("Acronym", i).Value <> Nothing Then
-                            objRange = oDoc.Range()
-                            If objRange.Find.Execute(FindText:=.Item("Acronym", i).Value, MatchCase:=True, MatchWholeWord:=True) Then
+                            If findFirstInstance(.Item("Acronym", i).Value) Then
                                 objRange.HighlightColorIndex = HLColor
                             End If
                         End If

@@ -5,7 +5,7 @@ Partial Public Class frmResults
     ''' An acronym row (AddRem holds Apply or Cancel) is followed by the rest of its definition rows:
     ''' DefNum counts them all, the acronym row's own definition included.
     ''' </summary>
-    Private Function lastDefinitionRow(ByVal row As Integer) As Integer
+    Friend Function lastDefinitionRow(ByVal row As Integer) As Integer
         Return row + Math.Max(strToInt(tblResults.Item("DefNum", row).Value), 1) - 1
     End Function
 
@@ -43,8 +43,7 @@ Partial Public Class frmResults
                         ' Word is brought into view unless the results table has a monitor of
                         ' its own.
                         If Not TwoMonitors Then Me.WindowState = FormWindowState.Minimized
-                        objRange = oDoc.Range()
-                        If objRange.Find.Execute(FindText:=strTemp2, MatchCase:=True, MatchWholeWord:=True) Then
+                        If findFirstInstance(strTemp2) Then
                             objRange.Select()
                         End If
                         objRange = Nothing

@@ -71,15 +71,10 @@ Partial Public Class frmResume
                     If .Item("AddRem", Temp1).Value Is Apply And .Item("Acronym", Temp1).Value <> Nothing Then
                         strTemp = .Item("Acronym", Temp1).Value
                         DoneFlag = False
-                        ' The acronym's definitions are on its own row and the DefNum - 1 rows
-                        ' below it.
-                        For Temp2 = 0 To Math.Max(strToInt(.Item("DefNum", Temp1).Value), 1) - 1
-                            StrDefTemp = .Item("Definition", Temp1 + Temp2).Value
-                            If .Item("Sel", Temp1 + Temp2).Value = True And StrDefTemp <> Nothing Then
-                                ' Further definitions go on rows of their own under the acronym.
-                                AcrTable = AcrTable & If(DoneFlag, "", strTemp) & vbTab & StrDefTemp & vbCr
-                                DoneFlag = True
-                            End If
+                        For Each StrDefTemp In tickedDefinitions(Temp1)
+                            ' Further definitions go on rows of their own under the acronym.
+                            AcrTable = AcrTable & If(DoneFlag, "", strTemp) & vbTab & StrDefTemp & vbCr
+                            DoneFlag = True
                         Next
                         If Not DoneFlag Then AcrTable = AcrTable & strTemp & vbTab & vbCr
                     End If
@@ -181,6 +176,20 @@ Partial Public Class frmResume
     End Sub
 
     ''' <summary>
+    ''' The definitions of the acronym on the row that are ticked and have text; they stand on its
+    ''' own row and the rows below it up to frmResults.lastDefinitionRow.
+    ''' </summary>
+    Private Function tickedDefinitions(ByVal row As Integer) As List(Of String)
+        Dim ticked As New List(Of String)
+        With frmResults.tblResults
+            For Temp2 = row To frmResults.lastDefinitionRow(row)
+                If .Item("Sel", Temp2).Value = True And .Item("Definition", Temp2).Value <> Nothing Then ticked.Add(.Item("Definition", Temp2).Value)
+            Next
+        End With
+        Return ticked
+    End Function
+
+    ''' <summary>
     ''' Merges the acronyms whose choice in the column is listName, with their ticked definitions,
     ''' into a list file in the White List format: the acronym, then its definitions, comma
     ''' separated, a comma inside a definition written as "%%%". An acronym already listed gets only
@@ -213,17 +222,14 @@ Partial Public Class frmResume
                         lines.Add(strTemp)
                         Temp4 = lines.Count - 1
                     End If
-                    For Temp2 = 0 To Math.Max(strToInt(.Item("DefNum", Temp1).Value), 1) - 1
-                        StrDefTemp = .Item("Definition", Temp1 + Temp2).Value
-                        If .Item("Sel", Temp1 + Temp2).Value = True And StrDefTemp <> Nothing Then
-                            StrDefTemp = rgxExp.Replace(StrDefTemp, "%%%")
-                            tempWhite = Split(lines(Temp4), ",")
-                            ' The analysis reads at most DefMax definitions for an acronym.
-                            AcronymCheckedFlag = Array.IndexOf(tempWhite, StrDefTemp, 1) > 0
-                            If Not AcronymCheckedFlag And tempWhite.GetUpperBound(0) < DefMax Then
-                                lines(Temp4) = lines(Temp4) & "," & StrDefTemp
-                                DoneFlag = True
-                            End If
+                    For Each StrDefTemp In tickedDefinitions(Temp1)
+                        StrDefTemp = rgxExp.Replace(StrDefTemp, "%%%")
+                        tempWhite = Split(lines(Temp4), ",")
+                        ' The analysis reads at most DefMax definitions for an acronym.
+                        AcronymCheckedFlag = Array.IndexOf(tempWhite, StrDefTemp, 1) > 0
+                        If Not AcronymCheckedFlag And tempWhite.GetUpperBound(0) < DefMax Then
+                            lines(Temp4) = lines(Temp4) & "," & StrDefTemp
+                            DoneFlag = True
                         End If
                     Next
                     ' A new list line needs at least one definition.

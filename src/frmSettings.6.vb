@@ -492,12 +492,7 @@ Partial Public Class frmSettings
             newProjects(0, e.Index) = "1"
             newProjects(1, e.Index) = s
             errorNum = 631
-            btnDAapply.Enabled = True
-            btnACapply.Enabled = True
-            btnWSapply.Enabled = True
-            btnDBapply.Enabled = True
-            btnMapply.Enabled = True
-            changesMade = True
+            markChanged()
             errorNum = 632
         Catch ex As Exception
             treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
@@ -519,12 +514,7 @@ Partial Public Class frmSettings
                 clbProjSearch.SetItemChecked(i, True)
             Next
 
-            btnDAapply.Enabled = True
-            btnACapply.Enabled = True
-            btnWSapply.Enabled = True
-            btnDBapply.Enabled = True
-            btnMapply.Enabled = True
-            changesMade = True
+            markChanged()
         Catch ex As Exception
             treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
         End Try
@@ -549,12 +539,7 @@ Partial Public Class frmSettings
             For i As Int16 = 0 To clbProjSearch.Items.Count - 1
                 clbProjSearch.SetItemChecked(i, False)
             Next
-            btnDAapply.Enabled = True
-            btnACapply.Enabled = True
-            btnWSapply.Enabled = True
-            btnDBapply.Enabled = True
-            btnMapply.Enabled = True
-            changesMade = True
+            markChanged()
         Catch ex As Exception
             treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
         End Try

@@ -1272,6 +1272,15 @@ exitSettings:
     End Sub
 
     ''' <summary>
+    ''' Looks for the first instance of the acronym in the active Word document, as a whole word and
+    ''' in its own case; when found, objRange holds it.
+    ''' </summary>
+    Function findFirstInstance(ByVal acronym As String) As Boolean
+        objRange = oDoc.Range()
+        Return objRange.Find.Execute(FindText:=acronym, MatchCase:=True, MatchWholeWord:=True)
+    End Function
+
+    ''' <summary>
     ''' errorNum, userMessage and errorSeverity arrive ByRef and shadow the module variables of the
     ''' same names inside this routine.
     ''' </summary>
