@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports ElreFen
 
 Public Class HighlightTests
@@ -8,25 +7,20 @@ Public Class HighlightTests
     ''' when pick is set; returns what the stand-in Word reported.
     ''' </summary>
     Private Shared Function Highlight(ByVal pick As Boolean) As String
-        Dim report As New StringWriter()
         Dim table As DataGridView = AnalysisTests.Analyze("NASA works with FBI and CIA." & vbLf & "NASA and FBI again.")
         table.Item("AddRem", AnalysisTests.Row(table, "CIA")).Value = Cancel
         Ui.Forms.frmResults.btnHL.PerformClick()
         Dim swatch As PictureBox = Ui.Forms.frmColor.pbGreen
-        Dim standardError As TextWriter = Console.Error
-        Console.SetError(report)
-        Try
-            GetType(Control).GetMethod("OnMouseEnter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(swatch, {EventArgs.Empty})
-            If pick Then
-                GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(swatch, {EventArgs.Empty})
-            Else
-                Ui.Forms.frmColor.Close()
-            End If
-            Ui.Pump()
-        Finally
-            Console.SetError(standardError)
-        End Try
-        Return report.ToString()
+        Return Ui.WordReport(
+            Sub()
+                Ui.Raise(swatch, "OnMouseEnter", EventArgs.Empty)
+                If pick Then
+                    Ui.Raise(swatch, "OnClick", EventArgs.Empty)
+                Else
+                    Ui.Forms.frmColor.Close()
+                End If
+                Ui.Pump()
+            End Sub)
     End Function
 
     <Fact>

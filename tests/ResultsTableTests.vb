@@ -88,15 +88,7 @@ Public Class ResultsTableTests
         Ui.Run(
             Sub()
                 Dim table As DataGridView = AnalysisTests.Analyze(Text)
-                Dim report As New StringWriter()
-                Dim standardError As TextWriter = Console.Error
-                Console.SetError(report)
-                Try
-                    Click(table, "Find", AnalysisTests.Row(table, "CIA"))
-                Finally
-                    Console.SetError(standardError)
-                End Try
-                Assert.Equal("Word: selection at 24-27: CIA" & Environment.NewLine, report.ToString())
+                Assert.Equal("Word: selection at 24-27: CIA" & Environment.NewLine, Ui.WordReport(Sub() Click(table, "Find", AnalysisTests.Row(table, "CIA"))))
             End Sub)
     End Sub
 

@@ -48,15 +48,7 @@ Public Class SavedTableTests
                 Environment.SetEnvironmentVariable("WORD_DOCUMENT", Ui.Write("other.txt", "Only the FBI here." & vbLf))
                 openFile(saved)
                 Dim table As DataGridView = Ui.Forms.frmResults.tblResults
-                Dim report As New StringWriter()
-                Dim standardError As TextWriter = Console.Error
-                Console.SetError(report)
-                Try
-                    Ui.Raise(table, "OnCellClick", New DataGridViewCellEventArgs(table.Columns("Find").Index, AnalysisTests.Row(table, "FBI")))
-                Finally
-                    Console.SetError(standardError)
-                End Try
-                Assert.Equal("Word: selection at 9-12: FBI" & Environment.NewLine, report.ToString())
+                Assert.Equal("Word: selection at 9-12: FBI" & Environment.NewLine, Ui.WordReport(Sub() Ui.Raise(table, "OnCellClick", New DataGridViewCellEventArgs(table.Columns("Find").Index, AnalysisTests.Row(table, "FBI")))))
             End Sub)
     End Sub
 End Class

@@ -92,6 +92,21 @@ Friend Class Ui
         Pump(50)
     End Sub
 
+    ''' <summary>
+    ''' What the stand-in Word reports on standard error while the action runs.
+    ''' </summary>
+    Public Shared Function WordReport(ByVal action As Action) As String
+        Dim report As New StringWriter()
+        Dim standardError As TextWriter = Console.Error
+        Console.SetError(report)
+        Try
+            action()
+        Finally
+            Console.SetError(standardError)
+        End Try
+        Return report.ToString()
+    End Function
+
     Public Shared Function Write(ByVal name As String, ByVal text As String) As String
         Dim file As String = Path.Combine(Folder, name)
         IO.File.WriteAllText(file, text)
