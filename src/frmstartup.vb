@@ -106,6 +106,8 @@ Partial Public Class frmstartup
 
             End If
             If trialExpired Then
+                ' The designer disables this form, and Mono does not close a disabled form.
+                Me.Enabled = True
                 Me.Close()
             Else
                 ' Only non-Lite first runs get the welcome form. FirstUse is cleared so it appears
