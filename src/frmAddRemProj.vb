@@ -468,6 +468,13 @@ check:      Dim FolderBrowser As New FolderBrowserDialog
         Next
     End Sub
 
+    Private Sub dgvProj_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvProj.CellContentClick
+        ' Mono raises no dirty-state event for a tick: the tick still waits in the editing cell.
+        If dgvProj.CurrentCell.EditedFormattedValue <> dgvProj.CurrentCell.Value Then
+            dgvProj.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            dgvProj_CurrentCellDirtyStateChanged(sender, e)
+        End If
+    End Sub
 
     Private Sub txtAddProj_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAddProj.TextChanged
         If txtAddProj.Text = "Enter the name of a new Project List" Or txtAddProj.Text = "" Then

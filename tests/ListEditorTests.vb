@@ -70,6 +70,17 @@ Public Class ListEditorTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A click on a tick as Mono raises it: the tick waits in the editing cell, CellContentClick
+    ''' follows, and no dirty-state event.
+    ''' </summary>
+    Private Shared Sub Tick(ByVal table As DataGridView, ByVal row As Integer)
+        table.CurrentCell = table("state", row)
+        table.BeginEdit(True)
+        CType(table.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = True
+        Ui.Raise(table, "OnCellContentClick", New DataGridViewCellEventArgs(table.Columns("state").Index, row))
+    End Sub
+
     <Fact>
     Public Sub ManageProjectListsAddsAProjectInAChosenFolderAndRemovesIt()
         Ui.Run(
@@ -93,10 +104,7 @@ Public Class ListEditorTests
                 Ui.Pump(50)
                 manage = Ui.Forms.frmAddRemProj
                 Assert.Equal("Moon", manage.dgvProj("projName", 0).Value)
-                ' A tick, with the dirty-state event that .NET raises on the click (Mono raises none
-                ' for a check box cell); that event enables Remove.
-                manage.dgvProj("state", 0).Value = True
-                Ui.Raise(manage.dgvProj, "OnCurrentCellDirtyStateChanged", EventArgs.Empty)
+                Tick(manage.dgvProj, 0)
                 Assert.True(manage.btnRemProj.Enabled)
                 Ui.Answers.Enqueue(DialogResult.Yes)
                 manage.btnRemProj.PerformClick()
@@ -105,6 +113,28 @@ Public Class ListEditorTests
                 Assert.DoesNotContain("Moon", Ui.Read("Settings.txt"))
                 Assert.DoesNotContain(CObj("Moon"), settings.clbProjSearch.Items.Cast(Of Object))
                 Assert.False(File.Exists(Path.Combine(folder, "Moon.txt")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeProjectListLocationMovesTheTickedListToTheChosenFolder()
+        Ui.Run(
+            Sub()
+                Ui.Write("Space.txt", "ESA,European Space Agency" & vbCrLf)
+                Dim moved As String = Directory.CreateDirectory(Path.Combine(Ui.Folder, "moved")).FullName
+                Dim settings As frmSettings = OpenSettings("tabSearch")
+                settings.btnAddRemProj.PerformClick()
+                Ui.Pump(50)
+                Dim manage As frmAddRemProj = Ui.Forms.frmAddRemProj
+                Tick(manage.dgvProj, 0)
+                Assert.True(manage.btnChngLoc.Enabled)
+                Ui.Folders.Enqueue(moved)
+                manage.btnChngLoc.PerformClick()
+                manage.btnOK.PerformClick()
+                Ui.Pump(50)
+                Assert.Equal("ESA,European Space Agency" & vbCrLf, File.ReadAllText(Path.Combine(moved, "Space.txt")))
+                Assert.False(File.Exists(Path.Combine(Ui.Folder, "Space.txt")))
+                Assert.Contains("Space><1><" & moved, Ui.Read("Settings.txt"))
             End Sub)
     End Sub
 End Class
