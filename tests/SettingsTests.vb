@@ -154,6 +154,63 @@ Public Class SettingsTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The product site's stand-in serves the running version raised by the given steps, and
+    ''' http_proxy points the program's request for the site at it.
+    ''' </summary>
+    <Theory>
+    <InlineData(0, 1, "minorupgrade.aspx")>
+    <InlineData(1, 0, "majorupgrade.aspx")>
+    <InlineData(0, 0, Nothing)>
+    Public Sub CheckForNewVersionComparesTheSiteVersionWithTheRunningOne(ByVal newerMajor As Integer, ByVal newerMinor As Integer, ByVal page As String)
+        Ui.Run(
+            Sub()
+                Ui.LoadSettings()
+                Dim running As String() = version.Split("."c)
+                Ui.Write("version.txt", (CInt(running(0)) + newerMajor) & "." & (CInt(running(1)) + newerMinor))
+                Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                probe.Start()
+                Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+                probe.Stop()
+                Dim site As Process = Process.Start("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ProductSite.exe") & """ " & port & " """ & Ui.Folder & """")
+                Dim proxy As String = Environment.GetEnvironmentVariable("http_proxy")
+                Environment.SetEnvironmentVariable("http_proxy", "http://localhost:" & port)
+                Net.WebRequest.DefaultWebProxy = Net.WebRequest.GetSystemWebProxy()
+                Try
+                    Dim until As Date = Date.Now.AddSeconds(10)
+                    Do Until Date.Now > until OrElse Listening(port)
+                        Ui.Pump(50)
+                    Loop
+                    Ui.Forms.frmStart.Show()
+                    Ui.Forms.frmStart.CheckForNewVersionToolStripMenuItem.PerformClick()
+                    Ui.Pump()
+                    If page Is Nothing Then
+                        Assert.Equal({"You have an up-to-date version"}, Ui.Messages)
+                        Assert.Null(Ui.OpenForm("frmNewVer"))
+                    Else
+                        Assert.StartsWith("You have an old version", Ui.Forms.frmNewVer.lblError.Text)
+                        Ui.ExpectPage("http://www.vendor-site.example/" & page)
+                        Ui.Forms.frmNewVer.btnGoTo.PerformClick()
+                        Assert.EndsWith("http://www.vendor-site.example/" & page, Ui.PageOpened())
+                    End If
+                Finally
+                    site.Kill()
+                    Environment.SetEnvironmentVariable("http_proxy", proxy)
+                    Net.WebRequest.DefaultWebProxy = Net.WebRequest.GetSystemWebProxy()
+                End Try
+            End Sub)
+    End Sub
+
+    Private Shared Function Listening(ByVal port As Integer) As Boolean
+        Try
+            Using client As New Net.Sockets.TcpClient("localhost", port)
+                Return True
+            End Using
+        Catch ex As Net.Sockets.SocketException
+            Return False
+        End Try
+    End Function
+
     <Fact>
     Public Sub LiteUsersAreOfferedThePROEditionsOrderPage()
         Ui.Run(
