@@ -33,41 +33,7 @@ Partial Public Class frmstartup
                 NoSkin = True
             Else
                 Try
-                    ' Each known name sets the SkinCrafter index and keeps the same name. An empty
-                    ' name uses index 0 but stores defaultSkin. An unknown name matches no case
-                    ' and keeps the designer's initial skin.
-                    Select Case Skin
-                        Case "None"
-                            SkinCrafterLight1.Skin = 0
-                            Skin = "None"
-                        Case "Cloud"
-                            SkinCrafterLight1.Skin = 1
-                            Skin = "Cloud"
-                        Case "Deka"
-                            SkinCrafterLight1.Skin = 2
-                            Skin = "Deka"
-                        Case "Eclipse"
-                            SkinCrafterLight1.Skin = 3
-                            Skin = "Eclipse"
-                        Case "Gloss"
-                            SkinCrafterLight1.Skin = 4
-                            Skin = "Gloss"
-                        Case "Glow"
-                            SkinCrafterLight1.Skin = 5
-                            Skin = "Glow"
-                        Case "Mac Style"
-                            SkinCrafterLight1.Skin = 8
-                            Skin = "Mac Style"
-                        Case "Vista Black"
-                            SkinCrafterLight1.Skin = 11
-                            Skin = "Vista Black"
-                        Case "Zondar"
-                            SkinCrafterLight1.Skin = 12
-                            Skin = "Zondar"
-                        Case ""
-                            SkinCrafterLight1.Skin = 0
-                            Skin = defaultSkin
-                    End Select
+                    applySkin(Skin)
                 Catch ex As Exception
 
                 End Try
@@ -76,6 +42,47 @@ Partial Public Class frmstartup
         Catch ex As Exception
             treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets SkinCrafterLight1 and Skin from a skin's name, for Load and Settings' Skin button.
+    ''' </summary>
+    Public Sub applySkin(ByVal name As String)
+        ' Each known name sets the SkinCrafter index and keeps the same name. An empty
+        ' name uses index 0 but stores defaultSkin. An unknown name matches no case
+        ' and keeps the designer's initial skin.
+        Select Case name
+            Case "None"
+                SkinCrafterLight1.Skin = 0
+                Skin = "None"
+            Case "Cloud"
+                SkinCrafterLight1.Skin = 1
+                Skin = "Cloud"
+            Case "Deka"
+                SkinCrafterLight1.Skin = 2
+                Skin = "Deka"
+            Case "Eclipse"
+                SkinCrafterLight1.Skin = 3
+                Skin = "Eclipse"
+            Case "Gloss"
+                SkinCrafterLight1.Skin = 4
+                Skin = "Gloss"
+            Case "Glow"
+                SkinCrafterLight1.Skin = 5
+                Skin = "Glow"
+            Case "Mac Style"
+                SkinCrafterLight1.Skin = 8
+                Skin = "Mac Style"
+            Case "Vista Black"
+                SkinCrafterLight1.Skin = 11
+                Skin = "Vista Black"
+            Case "Zondar"
+                SkinCrafterLight1.Skin = 12
+                Skin = "Zondar"
+            Case ""
+                SkinCrafterLight1.Skin = 0
+                Skin = defaultSkin
+        End Select
     End Sub
 
     Private Sub frmstartup_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
