@@ -98,7 +98,8 @@ Public Class frmAddRemProj
             Dim k1 As Int16
             i1 = Me.dgvProj.Rows.Count
             ' Adds one row for the new list. The loop below then rewrites every row, because the
-            ' insert at slot 0 has moved each existing list down one row.
+            ' insert at slot 0 has moved each existing list down one row; a rewritten row keeps no
+            ' tick or hiding from the list it showed before.
             Me.dgvProj.Rows.Add()
             k1 = -1
             For Temp1 = 0 To NumOfProj - 1
@@ -109,6 +110,7 @@ Public Class frmAddRemProj
                     k1 += 1
                     dgvProj.Item("projName", k1).Value = Projects(0, Temp1)
                     dgvProj.Item("projLoc", k1).Value = Projects(2, Temp1)
+                    dgvProj.Item("state", k1).Value = False : dgvProj.Rows(k1).Visible = True
                     Me.dgvProj.Columns("projName").ReadOnly = True
                     Me.dgvProj.Columns("projLoc").ReadOnly = True
                     Me.dgvProj.Columns("spacer").ReadOnly = True
@@ -134,6 +136,10 @@ Public Class frmAddRemProj
                     Next
                 End If
             Next
+            ' Rows beyond the lists, left over from removed ones, go.
+            Do While dgvProj.Rows.Count > k1 + 1
+                dgvProj.Rows.RemoveAt(k1 + 1)
+            Loop
 
             errorNum = 363
             ' Both lists are rebuilt from Projects so they follow the new slot order. Built-in
@@ -158,7 +164,7 @@ Public Class frmAddRemProj
                         frmSettings.cmbProj.Items.Add(Projects(0, Temp1)) 'Poplulates cmbProj combobox in frmSettings
                     End If
                     If strToInt(Projects(1, Temp1)) = 1 Then
-                        frmSettings.clbProjSearch.SetItemChecked(Temp1, True) 'Sets the Projects whose flag is set to 1 checked
+                        frmSettings.clbProjSearch.SetItemChecked(frmSettings.clbProjSearch.Items.Count - 1, True) 'Checks the item just added when its Project's flag is 1
                     End If
                 End If
 
@@ -177,10 +183,11 @@ Public Class frmAddRemProj
 
     Private Sub txtAddProj_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAddProj.KeyPress
         strTemp1 = e.KeyChar.ToString 'strTemp1 - temporary string variable
-        Temp1 = Asc(strTemp1) 'Temp1 - temporary char variable
+        ' A local code: the add loops, which let keys through, count with Temp1.
+        Dim keyCode As Int16 = Asc(strTemp1)
         ' Character 13 is Enter, so pressing Enter in the box acts like clicking "Set
         ' Location...".
-        If Temp1 = 13 Then btnAddProj.PerformClick()
+        If keyCode = 13 Then btnAddProj.PerformClick()
     End Sub
 
     ''' <summary>
@@ -310,8 +317,9 @@ check:      Me.Opacity = 0.9
                         ' missing, the list is still removed.
                         If System.IO.File.Exists(Me.dgvProj.Item("projLoc", m).Value & "\" & Me.dgvProj.Item("projName", m).Value & ".txt") Then System.IO.File.Delete(Me.dgvProj.Item("projLoc", m).Value & "\" & Me.dgvProj.Item("projName", m).Value & ".txt")
                         ' The row is hidden rather than removed, so the row indices m used by this
-                        ' loop stay valid.
+                        ' loop stay valid. Its tick goes, so no later Remove or move takes it again.
                         dgvProj.Rows(m).Visible = False
+                        dgvProj.Item("state", m).Value = False
 
 
                     End If
@@ -319,6 +327,8 @@ check:      Me.Opacity = 0.9
 
                 frmSettings.markChanged()
                 PLchanged = True
+                ' With the removed rows unticked, the buttons follow the ticks left.
+                dgvProj_CurrentCellDirtyStateChanged(sender, e)
             End If
             Me.Opacity = 1
         Catch ex As Exception
@@ -333,9 +343,10 @@ check:      Me.Opacity = 0.9
             ' Hiding the grid avoids a repaint for each row while the values change.
             Me.dgvProj.Visible = False
             Dim rcount As Int16 = dgvProj.Rows.Count
+            ' Built-in lists, whose tick is read-only, and removed, hidden rows stay unticked.
             For rowIdx As Int16 = 0 To rcount - 1
                 System.Windows.Forms.Application.DoEvents()
-                Me.dgvProj.Item("state", rowIdx).Value = True
+                If Me.dgvProj.Rows(rowIdx).Visible And Not Me.dgvProj.Item("state", rowIdx).ReadOnly Then Me.dgvProj.Item("state", rowIdx).Value = True
             Next
             Me.dgvProj.Visible = True
         Catch ex As Exception

@@ -38,11 +38,6 @@ Public Class frmBackup
 
             getSettings(AutoBackup, BackupLoc, Bdate, Btime, UseNumber, UseSecialChars, UseArticles, UsePlural, UseLower, BL, BLloc, WL, WLloc, DS, Projects, Skin, SearchEngine, BuiltInProjects, FirstUse, Cap)
 
-            ' Stamped before the settings file is rewritten, so the copied file carries this
-            ' backup's date and time in the current culture's short formats.
-            Bdate = Date.Now.ToString("d")
-            Btime = Date.Now.ToString("t")
-
             ' Clears every row the results form reads, so a row left from an earlier backup cannot
             ' be shown again. For example, with NumOfProj = 4 this clears rows 0 to 6.
             For i = 0 To NumOfProj + 2
@@ -79,6 +74,11 @@ Public Class frmBackup
             errorSeverity = 2
             ' Checked again because cancelling either dialog leaves the location undefined.
             If BackupLoc <> "NotDefined" Then
+                ' Stamped only once a backup runs, and before the settings file is rewritten, so
+                ' the copied file carries this backup's date and time in the current culture's
+                ' short formats.
+                Bdate = Date.Now.ToString("d")
+                Btime = Date.Now.ToString("t")
                 ' Rewritten so the copy below holds the new Bdate and Btime.
                 updateSettingsFile(AutoBackup, BackupLoc, Bdate, Btime, UseNumber, UseSecialChars, UseArticles, UsePlural, UseLower, BL, BLloc, WL, WLloc, DS, Projects, Skin, SearchEngine, version, FirstUse, Cap, TwoMonitors, TwoMinitorsTipdisplayed)
                 errorNum = 372

@@ -220,7 +220,7 @@ Partial Public Class frmResults
                         Idx0 += 1
                     Else
                         errorNum = 807 : EvOdd = AcrNum Mod 2 : If EvOdd = 0 Then col = Color.White Else col = Color.Lavender
-                        For Idx2 = Idx0 To Idx0 + strToInt(tblResults.Item("DefNum", Idx0).Value)
+                        For Idx2 = Idx0 To Idx0 + strToInt(tblResults.Item("DefNum", Idx0).Value) - 1
                             Application.DoEvents()
                             For k = 0 To 10
                                 Application.DoEvents()

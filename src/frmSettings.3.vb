@@ -334,7 +334,7 @@ Partial Public Class frmSettings
                 ContextMenuStrip1.Enabled = True
                 If File.Exists(BLloc + "\Blacklist.txt") Then
 
-                    Dim BlackSR As StreamReader
+                    Dim BlackSR As StreamReader = Nothing
                     Try
                         BlackSR = File.OpenText(BLloc + "\Blacklist.txt")
                         x = 0
@@ -364,6 +364,10 @@ Partial Public Class frmSettings
 
                     Catch ex As Exception
                         MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, AppTitle)
+                        ' A list read only in part is not shown, and the mode stays display, so no
+                        ' update can write the part over the file.
+                        If BlackSR IsNot Nothing Then BlackSR.Close()
+                        tableBlack.Rows.Clear() : x = -1
                     End Try
 
                     errorNum = 799
@@ -392,7 +396,7 @@ Partial Public Class frmSettings
                     MsgBox("Black List is empty", MsgBoxStyle.OkOnly, AppTitle)
                 End If
 
-                btnBlack.Text = "Update the Black List"
+                If x >= 0 Then btnBlack.Text = "Update the Black List"
                 frmSettingsUpdate = False
                 Visible = True
                 frmSaving.Close()
@@ -568,8 +572,9 @@ Partial Public Class frmSettings
         errorSeverity = 2
 
         Try
-            ' A RowIndex of -1 is the column header row, which has no AddRem cell.
-            If e.RowIndex >= 0 Then
+            ' A RowIndex of -1 is the column header row and a ColumnIndex of -1 the row header
+            ' column, neither of which has an AddRem cell.
+            If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
                 If tableBlack.Columns(e.ColumnIndex).Name = "AddRem" Then
                     ' The tooltip describes what a click will do next: a row currently marked
                     ' Apply would be removed, and a row marked Cancel would be added back.

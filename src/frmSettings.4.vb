@@ -26,8 +26,7 @@ Partial Public Class frmSettings
                 WhiteNum = 0
                 If File.Exists(WLloc & "\Whitelist.txt") = True Then
                     Try
-                        Dim FRe As StreamReader
-                        FRe = File.OpenText(WLloc & "\Whitelist.txt")
+                        Using FRe As StreamReader = File.OpenText(WLloc & "\Whitelist.txt")
 
                         TableRow = 0
                         Do While FRe.Peek <> -1
@@ -39,7 +38,8 @@ Partial Public Class frmSettings
                             TempArray = Split(strTemp, ",")
 
                             ' Comparing with Nothing treats it as an empty string, so blank lines
-                            ' and lines starting with a comma add no rows.
+                            ' and lines starting with a comma add no rows. A line with no comma
+                            ' holds an acronym with no definition yet.
                             If TempArray(0) <> Nothing Then
                                 tableWhite.Rows.Add()
                                 tableWhite("AcronymW", TableRow).Value = TempArray(0)
@@ -53,7 +53,7 @@ Partial Public Class frmSettings
                                 tableWhite("DefCountW", TableRow).Value = "1"
                                 WhiteNum = WhiteNum + 1
                                 tableWhite("AddRemW", TableRow).Value = Apply
-                                strTemp4 = TempArray(1)
+                                strTemp4 = If(TempArray.GetUpperBound(0) > 0, TempArray(1), "")
                                 strTemp4 = rgxExp.Replace(strTemp4, ",")
                                 tableWhite("DefinitionW", TableRow).Value = strTemp4
                                 tableWhite("DefinitionW", TableRow).ToolTipText = "Click to edit"
@@ -65,10 +65,11 @@ Partial Public Class frmSettings
                                         tableWhite.Rows.Add()
                                         strTemp4 = TempArray(j)
                                         strTemp4 = rgxExp.Replace(strTemp4, ",")
-                                        ' Appending the definition number keeps continuation rows
-                                        ' right after their head row once the grid is sorted on
-                                        ' this column, so "NASA" comes before "NASA2" and "NASA3".
-                                        tableWhite("sortAcronymW", TableRow).Value = TempArray(0) & (j).ToString
+                                        ' Appending a space and the definition number, padded to
+                                        ' three digits, keeps continuation rows right after their
+                                        ' head row and in order once the grid is sorted on this
+                                        ' column: "NASA", "NASA 002" ... "NASA 010", then "NASA2".
+                                        tableWhite("sortAcronymW", TableRow).Value = TempArray(0) & " " & j.ToString("000")
                                         tableWhite("DefinitionW", TableRow).Value = strTemp4
                                         tableWhite("DefinitionW", TableRow).ToolTipText = "Click to edit"
                                         tableWhite("SelW", TableRow).Value = True
@@ -83,7 +84,7 @@ Partial Public Class frmSettings
                             If TableRow > 32000 Then Exit Do
                         Loop
                         errorNum = 212
-                        FRe.Close()
+                        End Using
                         If WhiteNum = 0 Then
                             frmSettingsUpdate = False : Me.Visible = True : frmSaving.Close()
                             MsgBox("White List is empty", vbOKOnly + vbDefaultButton1, AppTitle)
@@ -112,13 +113,16 @@ Partial Public Class frmSettings
 
                     Catch ex As Exception
                         MsgBox(ex.Message.ToString(), vbExclamation, AppTitle)
+                        ' A list read only in part is not shown, and the mode stays display, so no
+                        ' update can write the part over the file.
+                        tableWhite.Rows.Clear() : WhiteNum = -1
                     End Try
                 Else
                     errorNum = 802
                     frmSettingsUpdate = False : Me.Visible = True : frmSaving.Close()
                     MsgBox("White List is empty", vbOKOnly + vbDefaultButton1, AppTitle)
                 End If
-                btnWhite.Text = "Update the White List"
+                If WhiteNum >= 0 Then btnWhite.Text = "Update the White List"
                 frmSettingsUpdate = False : Me.Visible = True : frmSaving.Close()
             Else
                 errorNum = 213
@@ -199,8 +203,7 @@ Partial Public Class frmSettings
                 tableWhite.Rows.Clear() : WhiteNum = 0
                 If File.Exists(WLloc & "\Whitelist.txt") = True Then
                     Try
-                        Dim FRe As StreamReader
-                        FRe = File.OpenText(WLloc & "\Whitelist.txt")
+                        Using FRe As StreamReader = File.OpenText(WLloc & "\Whitelist.txt")
 
                         TableRow = 0
                         ' This is the same load as on the first click. Both readers must match the
@@ -217,7 +220,7 @@ Partial Public Class frmSettings
                                 tableWhite("DefCountW", TableRow).Value = "1"
                                 WhiteNum = WhiteNum + 1
                                 tableWhite("AddRemW", TableRow).Value = Apply
-                                strTemp4 = TempArray(1)
+                                strTemp4 = If(TempArray.GetUpperBound(0) > 0, TempArray(1), "")
                                 strTemp4 = rgxExp.Replace(strTemp4, ",")
                                 tableWhite("DefinitionW", TableRow).Value = strTemp4
                                 tableWhite("DefinitionW", TableRow).ToolTipText = "Click to edit"
@@ -229,7 +232,7 @@ Partial Public Class frmSettings
                                         strTemp4 = TempArray(i)
                                         strTemp4 = rgxExp.Replace(strTemp4, ",")
 
-                                        tableWhite("sortAcronymW", TableRow).Value = TempArray(0) & (i).ToString
+                                        tableWhite("sortAcronymW", TableRow).Value = TempArray(0) & " " & i.ToString("000")
                                         tableWhite("DefinitionW", TableRow).Value = strTemp4
                                         tableWhite("DefinitionW", TableRow).ToolTipText = "Click to edit"
                                         tableWhite("SelW", TableRow).Value = True
@@ -242,7 +245,7 @@ Partial Public Class frmSettings
                             If TableRow > 32000 Then Exit Do
                         Loop
                         errorNum = 216
-                        FRe.Close()
+                        End Using
                     Catch ex As Exception
                         MsgBox(ex.Message.ToString(), vbExclamation, AppTitle)
                     End Try
@@ -278,7 +281,8 @@ Partial Public Class frmSettings
             Busy = "Free" : aut = False
 
         Catch ex As Exception
-
+            tableWhite.Visible = True : frmSettingsUpdate = False : Me.Visible = True : frmSaving.Close()
+            Busy = "Free" : aut = False
             Call treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
         End Try
     End Sub

@@ -80,7 +80,7 @@ Partial Public Class frmSettings
         Dim i As Integer
         Try
             aut = True
-            If Not e.RowIndex < 0 Then
+            If Not e.RowIndex < 0 And Not e.ColumnIndex < 0 Then
                 If tableWhite.Columns(e.ColumnIndex).Name = "AddRemW" Then
                     If tableWhite("AddRemW", e.RowIndex).Value Is Apply Then
                         tableWhite("AddRemW", e.RowIndex).Value = Cancel
@@ -178,7 +178,7 @@ Partial Public Class frmSettings
     Private Sub tableWhite_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles tableWhite.CellMouseMove
         errorNum = 228 : userMessage = "" : errorSeverity = 2
         Try
-            If Not e.RowIndex < 0 Then
+            If Not e.RowIndex < 0 And Not e.ColumnIndex < 0 Then
                 If tableWhite.Columns(e.ColumnIndex).Name = "AddRemW" Then
                     If tableWhite("AddRemW", e.RowIndex).Value Is Apply Then
                         tableWhite("AddRemW", e.RowIndex).ToolTipText = "Click to remove"
@@ -326,8 +326,8 @@ Partial Public Class frmSettings
 
             ' The rows of one acronym share a background colour, so the first row below with a
             ' different colour marks where its group ends. The new definition goes there, or at
-            ' the bottom when the group is last. Only 19 rows below the current one are examined.
-            For h = 1 To 19
+            ' the bottom when the group is last.
+            For h = 1 To rowCount - curRow
                 Application.DoEvents()
                 If curRow + h = rowCount Then
                     newRow = rowCount
@@ -361,10 +361,10 @@ Partial Public Class frmSettings
                 End If
                 If tableWhite("AddRemW", g).Value Is Apply Or tableWhite("AddRemW", g).Value Is Cancel Then
                     ' The acronym row holds definition 1 even before it has text, so the first
-                    ' added row becomes definition 2, e.g. DefNumW 0 gives DefNumW 1 and a new
-                    ' DefCountW of 2.
+                    ' added row becomes definition 2 of a group of two, e.g. DefNumW 0 gives
+                    ' DefNumW 2 and a new DefCountW of 2.
                     If tableWhite("DefNumW", g).Value = "0" Then
-                        tableWhite("DefNumW", g).Value = "1"
+                        tableWhite("DefNumW", g).Value = "2"
                         tableWhite("DefCountW", g).Value = "1"
                         tableWhite("DefCountW", newRow).Value = "2"
                         Exit Do

@@ -173,10 +173,10 @@ Partial Public Class frmSettings
             Dim Count As Integer = tableWhite.RowCount
             Dim Loc As Integer
 
-            ' Looks at most 19 rows below the current one for the end of the group. Reaching the
-            ' grid's end means append. Otherwise the new row is inserted at the first row whose
+            ' Looks below the current row for the end of the group. Reaching the grid's end means
+            ' append. Otherwise the new row is inserted at the first row whose
             ' AddRemW color differs from the current cell's, ahead of the next acronym.
-            For i As Integer = 1 To 19
+            For i As Integer = 1 To Count - Num
                 Application.DoEvents()
                 If Num + i = Count Then
                     Loc = Count
@@ -209,11 +209,11 @@ Partial Public Class frmSettings
                     Exit Do
                 End If
                 If tableWhite.Rows(x).Cells("AddRemW").Value Is Apply Or tableWhite.Rows(x).Cells("AddRemW").Value Is Cancel Then
-                    ' Worked numbers: a head at DefNumW "0" becomes DefNumW 1 and DefCountW 1, and
-                    ' the new row gets DefCountW 2. A head at DefNumW 2 becomes 3, and the new row
-                    ' gets 3.
+                    ' Worked numbers: a head at DefNumW "0" becomes DefNumW 2 (its own row and the
+                    ' new one) and DefCountW 1, and the new row gets DefCountW 2. A head at DefNumW
+                    ' 2 becomes 3, and the new row gets 3.
                     If tableWhite.Rows(x).Cells("DefNumW").Value = "0" Then
-                        tableWhite.Rows(x).Cells("DefNumW").Value = "1"
+                        tableWhite.Rows(x).Cells("DefNumW").Value = "2"
                         tableWhite.Rows(x).Cells("DefCountW").Value = "1"
                         tableWhite.Rows(Loc).Cells("DefCountW").Value = "2"
                         Exit Do

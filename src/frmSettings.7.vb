@@ -42,6 +42,7 @@ Partial Public Class frmSettings
             If Not FoudProj Then
                 MsgBox("Please enter a valid Project Name", , AppTitle)
                 tableProject.Visible = True
+                Busy = "Free" : aut = False
                 Exit Sub
             End If
             ' frmSettingsUpdate stays True while this form is hidden behind frmSaving. The paths
@@ -63,7 +64,7 @@ Partial Public Class frmSettings
 
                 If File.Exists(FileName) Then
                     Try
-                        Dim fileReader As StreamReader = File.OpenText(FileName)
+                        Using fileReader As StreamReader = File.OpenText(FileName)
 
                         TableRow = 0
 
@@ -74,7 +75,8 @@ Partial Public Class frmSettings
                             TempArray = Split(strTemp, ",")
 
                             ' Splitting an empty line gives one empty element, and comparing it to
-                            ' Nothing is True in VB, so blank lines add no row.
+                            ' Nothing is True in VB, so blank lines add no row. A line with no comma
+                            ' holds an acronym with no definition yet.
                             If TempArray(0) <> Nothing Then
                                 tableProject.Rows.Add()
 
@@ -92,7 +94,7 @@ Partial Public Class frmSettings
                                 ProjNum += 1
                                 tableProject("AddRemP", TableRow).Value = Apply
 
-                                strTemp4 = TempArray(1)
+                                strTemp4 = If(TempArray.GetUpperBound(0) > 0, TempArray(1), "")
                                 ' Definitions are stored comma-separated. On save, rgxExp1 matches
                                 ' are written as "%%%"; on load, rgxExp turns its matches back
                                 ' into commas. The two patterns must stay inverse for definitions
@@ -113,11 +115,12 @@ Partial Public Class frmSettings
                                         strTemp4 = TempArray(y)
                                         strTemp4 = rgxExp.Replace(strTemp4, ",")
 
-                                        ' The key is the acronym plus the definition number, so
-                                        ' "ABC2" sorts after the head row "ABC". This keeps a
-                                        ' group's rows behind their head when the grid is sorted
-                                        ' by this column.
-                                        tableProject("sortAcronymP", TableRow).Value = TempArray(0) + y.ToString
+                                        ' The key is the acronym, a space and the definition number
+                                        ' padded to three digits, so "ABC 002" sorts after the head
+                                        ' row "ABC", before "ABC 010" and before another acronym
+                                        ' "ABC2". This keeps a group's rows behind their head, in
+                                        ' order, when the grid is sorted by this column.
+                                        tableProject("sortAcronymP", TableRow).Value = TempArray(0) + " " + y.ToString("000")
 
                                         tableProject("DefinitionP", TableRow).Value = strTemp4
                                         tableProject("DefinitionP", TableRow).ToolTipText = "Click to edit"
@@ -144,12 +147,15 @@ Partial Public Class frmSettings
                             End If
                         Loop
                         errorNum = 250
-                        fileReader.Close()
+                        End Using
                     Catch Ex As Exception
                         MsgBox(Ex.Message.ToString, vbExclamation + vbOKOnly, AppTitle)
+                        ' A list read only in part is not shown, and the mode stays display, so no
+                        ' update can write the part over the file.
+                        tableProject.Rows.Clear() : ProjNum = -1
                     End Try
 
-                    ' ProjNum counts head rows read, including any added before a read error.
+                    ' ProjNum counts head rows read, or is -1 after a read error.
                     If ProjNum = 0 Then
                         frmSettingsUpdate = False
                         Me.Visible = True
@@ -197,8 +203,8 @@ Partial Public Class frmSettings
                 End If
 
                 ' Even when the file is missing or empty, the caption switches to update mode, so
-                ' the next click writes the grid to this file.
-                btnProject.Text = "Update the Project List"
+                ' the next click writes the grid to this file; not after a failed read.
+                If ProjNum >= 0 Then btnProject.Text = "Update the Project List"
                 frmSettingsUpdate = False
                 Me.Visible = True
                 frmSaving.Close()
@@ -296,7 +302,7 @@ Partial Public Class frmSettings
                 ' display branch and must stay in step with it.
                 If File.Exists(FileName) Then
                     Try
-                        Dim fileReader As StreamReader = File.OpenText(FileName)
+                        Using fileReader As StreamReader = File.OpenText(FileName)
 
                         TableRow = 0
 
@@ -318,7 +324,7 @@ Partial Public Class frmSettings
                                 ProjNum += 1
                                 tableProject("AddRemP", TableRow).Value = Apply
 
-                                strTemp4 = TempArray(1)
+                                strTemp4 = If(TempArray.GetUpperBound(0) > 0, TempArray(1), "")
                                 strTemp4 = rgxExp.Replace(strTemp4, ",")
 
                                 tableProject("DefinitionP", TableRow).Value = strTemp4
@@ -335,7 +341,7 @@ Partial Public Class frmSettings
                                         strTemp4 = TempArray(y)
                                         strTemp4 = rgxExp.Replace(strTemp4, ",")
 
-                                        tableProject("sortAcronymP", TableRow).Value = TempArray(0) + y.ToString
+                                        tableProject("sortAcronymP", TableRow).Value = TempArray(0) + " " + y.ToString("000")
 
                                         tableProject("DefinitionP", TableRow).Value = strTemp4
                                         tableProject("DefinitionP", TableRow).ToolTipText = "Click to edit"
@@ -354,7 +360,7 @@ Partial Public Class frmSettings
                             End If
                         Loop
                         errorNum = 254
-                        fileReader.Close()
+                        End Using
                     Catch Ex As Exception
                         MsgBox(Ex.Message.ToString, vbExclamation + vbOKOnly, AppTitle)
                     End Try
@@ -413,6 +419,8 @@ Partial Public Class frmSettings
             aut = False
 
         Catch ex As Exception
+            tableProject.Visible = True : frmSettingsUpdate = False : Me.Visible = True : frmSaving.Close()
+            Busy = "Free" : aut = False
             treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
         End Try
 
@@ -442,7 +450,7 @@ Partial Public Class frmSettings
             'if cmbProj changes then change the FileName var
             ProjName = cmbProj.Text
             If OldProjName = Nothing Then OldProjName = cmbProj.Text
-            If FileName <> OldProjName Then
+            If ProjName <> OldProjName Then
 
                 ' Back in display mode, the next click loads a list instead of saving the grid
                 ' over the file.
@@ -464,7 +472,7 @@ Partial Public Class frmSettings
         errorSeverity = 2
         Try
             aut = True
-            If e.RowIndex >= 0 Then
+            If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
                 If tableProject.Columns(e.ColumnIndex).Name = "AddRemP" Then
                     ' Only head rows hold Apply or Cancel, so clicking the icon of any other row
                     ' changes nothing. Removing grays the acronym and every definition of the
@@ -574,7 +582,7 @@ Partial Public Class frmSettings
         userMessage = ""
         errorSeverity = 2
         Try
-            If e.RowIndex >= 0 Then
+            If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
                 If tableProject.Columns(e.ColumnIndex).Name = "AddRemP" Then
                     If tableProject("AddRemP", e.RowIndex).Value Is Apply Then
                         ' The tooltip follows the current state; rows without Apply or Cancel get
@@ -683,7 +691,7 @@ Partial Public Class frmSettings
             Dim StartClr As Color = tableProject.CurrentCell.Style.BackColor
             Dim Count As Integer = tableProject.RowCount
             Dim Loc As Integer
-            For i As Integer = 1 To 19
+            For i As Integer = 1 To Count - Num
                 Application.DoEvents()
                 If Num + i = Count Then
                     Loc = Count
@@ -705,8 +713,9 @@ Partial Public Class frmSettings
             For x As Integer = Num To Num - DefMax + 1 Step -1
                 errorNum = 269
                 If tableProject("AddRemP", x).Value Is Apply Or tableProject("AddRemP", x).Value Is Cancel Then
+                    ' A head at "0" and the new row make a group of two.
                     If tableProject("DefNumP", x).Value = "0" Then
-                        tableProject("DefNumP", x).Value = "1"
+                        tableProject("DefNumP", x).Value = "2"
                         tableProject("DefCountP", x).Value = "1"
                         tableProject("DefCountP", Loc).Value = "2"
                     Else

@@ -53,6 +53,7 @@ Partial Public Class frmStart
                 MessageBox.Show("ElreFen can't detect open Word document." + Chr(13) + "If the document is open, please restart your PC." + Chr(13) + Chr(13) + "If the problem persists, please contact our technical support:" + Chr(13) + "support@helpdesk.example", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 objWord = Nothing
                 Application.Restart()
+                Exit Sub
             End Try
 
             ' Get the active document.
@@ -105,6 +106,7 @@ Partial Public Class frmStart
                 oDoc = Nothing
                 doc = Nothing
                 Application.Restart()
+                Exit Sub
             End Try
 
             openErrorPage = True
@@ -1537,7 +1539,7 @@ NextAcrWordsListA:
                                 ' Acronyms of three letters or more need the next letter from
                                 ' word Temp4 + WordsListCount.
                                 If strToInt(AcrArray(2, Temp1)) > 2 Then 'for acronyms bigger than 2 letters
-                                    If Temp4 + 2 > WordsNum Then
+                                    If Temp4 + WordsListCount > WordsNum Then
                                         errorNum = 66
                                         GoTo ContinueAcrLoop2
                                     End If
@@ -2141,7 +2143,7 @@ NextAcrWordsList3A:
                                                         Case 1
                                                             errorNum = 148
                                                             If Cap Then
-                                                                WordsList(Temp4 + Temp2 + WordsListCount - 4) = StrConv(WordsList(Temp4 + Temp2 + WordsListCount - 4), VbStrConv.ProperCase)
+                                                                WordsList(Temp4 + Temp2 + WordsListCount - 4) = StrConv(WordsList(Temp4 + Temp2 + WordsListCount - 4), VbStrConv.Lowercase)
                                                             End If
                                                             matchTemp = matchTemp + " " + WordsList(Temp4 + Temp2 + WordsListCount - 4) + " " + WordsList(Temp4 + Temp2 + WordsListCount - 3)
                                                         Case 2
@@ -2150,6 +2152,10 @@ NextAcrWordsList3A:
                                                             WordsList(Temp4 + Temp2 + WordsListCount - 4) = StrConv(WordsList(Temp4 + Temp2 + WordsListCount - 4), VbStrConv.Lowercase)
                                                             matchTemp = matchTemp + " " + WordsList(Temp4 + Temp2 + WordsListCount - 5) + " " + WordsList(Temp4 + Temp2 + WordsListCount - 4) + " " + WordsList(Temp4 + Temp2 + WordsListCount - 3)
                                                     End Select
+                                                    ' The skipped words are now in the phrase: they
+                                                    ' count as inside it, so later letters append only
+                                                    ' their own word and skip no second group.
+                                                    If ConWordDetected1 > 0 Then ConWordDetected = ConWordDetected1 : ConWordDetected1 = 0
                                                     ' The phrase is complete only when the last letter
                                                     ' has matched.
                                                     If Temp2 = strToInt(AcrArray(2, Temp1)) Then
@@ -2352,8 +2358,9 @@ SkipIteration3:
                             End If
                             errorNum = 178
 ddCompletedAcr:
+NextAcrPlace:
                             ' The connecting-word state must be cleared before the next
-                            ' acronym in the bucket is tried.
+                            ' acronym in the bucket is tried, whichever way this one ended.
                             ConWordDetected = 0
                             ConWordDetected1 = 0
                             ConWordPosition = 0
@@ -2365,7 +2372,6 @@ ddCompletedAcr:
                                 AcrLengTemp = 0
                             End If
                             errorNum = 179
-NextAcrPlace:
                         Next
                         errorNum = 180
                     End If

@@ -211,6 +211,7 @@ Partial Public Class frmStart
             ' does not exist then). Both show frmNewVer with Ver = False and stop here.
             reader = New StreamReader(webVersion.OpenRead("http://www.product-site.example/version.txt"))
             s = reader.ReadToEnd() ' e.g. 4.51
+            reader.Close()
             webVer = Split(s, ".")
             siteVersion(0) = strToInt(webVer(0)) 'major version
             siteVersion(1) = strToInt(webVer(1)) 'minor version
@@ -234,6 +235,7 @@ Partial Public Class frmStart
         If siteVersion(0) = 0 Then
             Ver = False
             frmNewVer.Show()
+            Exit Sub
         End If
         ' Ver and MajorVer or MinorVer are set before frmNewVer is shown. A newer major wins
         ' regardless of minor. The minor is compared only when the majors match.

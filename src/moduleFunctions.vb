@@ -64,6 +64,9 @@ Module moduleFunctions
             Dim temp As String
             Dim Son() As String
 
+            ' Slots that the file does not fill stay empty, so a list removed since the last read
+            ' is not kept, or shown twice, from what the array held before.
+            ReDim Projects(2, NumOfProj - 1)
             ' The relative path depends on the current directory, not the application folder.
             If System.IO.File.Exists("Settings.txt") = True Then
                 'Open the file
@@ -301,13 +304,13 @@ EditSettings:
                 i = 1
                 Do While objStreamReader.Peek <> -1
                     If i = 1 Then
-                        ' The legacy first line must read "True" or "False". Anything else ends in
-                        ' treatError.
-                        BL = objStreamReader.ReadLine
+                        ' The legacy first three lines read "True" or "False". Only "False" turns
+                        ' a setting off, so an empty or other line keeps the default, True.
+                        BL = objStreamReader.ReadLine <> "False"
                     ElseIf i = 2 Then
-                        WL = objStreamReader.ReadLine
+                        WL = objStreamReader.ReadLine <> "False"
                     ElseIf i = 3 Then
-                        DS = objStreamReader.ReadLine
+                        DS = objStreamReader.ReadLine <> "False"
                     ElseIf i = NumOfProj + 4 Then
                         GoTo exitLoop2
                     Else
@@ -508,8 +511,8 @@ exitSettings:
             'Calculate a signature of the document (Length and each letters ASCII value)
             '----------------------------------------    
             sig = 0
-            ' The dimming and frmSaving are undone at 613 to 617, which is reached only when no
-            ' exception occurs.
+            ' The dimming and frmSaving are undone at the end, or in the Catch when an exception
+            ' occurs.
             frmResults.Opacity = 0.9
             frmSaving.Label1.Text = "Saving"
             frmSaving.Show()
@@ -684,6 +687,7 @@ exitSettings:
             errorNum = 740
             frmSaving.Close()
         Catch ex As Exception
+            frmResults.Enabled = True : frmResults.Opacity = 1 : frmSaving.Close()
             MsgBox("Can't save Results Table" & vbCr & ex.Message.ToString)
         End Try
 
@@ -772,9 +776,10 @@ exitSettings:
         Next xxx
         savedDoc = vbNullString
 
-        ' On a mismatch nothing is loaded. frmSaving is closed only on the success path below.
+        ' On a mismatch nothing is loaded.
         If sig <> savedsig Then
             MsgBox("The file is not valid")
+            frmSaving.Close()
         Else
             savedDocOpened = True
             saveDocName = savedFileName
@@ -1233,10 +1238,9 @@ exitSettings:
         Dim a As Int16
         errorNum = 797
         Try
-            ' This path is relative to the current directory, while MRUupdate uses the application
-            ' base directory. The two refer to the same file only when those folders match.
-            If System.IO.File.Exists("MRU.dat") Then
-                Using objStreamReader As System.IO.TextReader = New System.IO.StreamReader("MRU.dat")
+            ' The application base directory, where MRUupdate writes the file.
+            If System.IO.File.Exists(AppDomain.CurrentDomain.BaseDirectory.ToString & "MRU.dat") Then
+                Using objStreamReader As System.IO.TextReader = New System.IO.StreamReader(AppDomain.CurrentDomain.BaseDirectory.ToString & "MRU.dat")
                     MRUfile = objStreamReader.ReadToEnd
 
                 End Using

@@ -48,6 +48,8 @@ Module moduleVariables
     Public curs As Int16
     Public Busy As String
     Public AppTitle As String
+    ' Comes before every array sized by it, since the fields are set up in this order.
+    Public NumOfProj As Int16 = 39
     Public WLfromFile(0 To DefMax, 0 To 0) As String
     Public WLfromtable(0 To DefMax, 0 To 0) As String
     Public PRJfromFile(0 To NumOfProj - 1, 0 To DefMax, 0 To 0) As String
@@ -57,7 +59,6 @@ Module moduleVariables
     ''' </summary>
     Public BLfromFile() As String
     Public BLfromtable() As String
-    Public NumOfProj As Int16 = 39
     ''' <summary>
     ''' With NumOfProj at 39 this spans 0 To 38, one column per index.
     ''' </summary>

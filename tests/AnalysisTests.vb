@@ -4,10 +4,11 @@ Public Class AnalysisTests
     Friend Const Text As String = "The National Aeronautics and Space Administration (NASA) works with the Federal Bureau of Investigation (FBI)."
 
     ''' <summary>
-    ''' Opens the stand-in Word on the text and runs the analysis from frmStart.
+    ''' Opens the stand-in Word on the text, ended by a paragraph mark unless told otherwise, and
+    ''' runs the analysis from frmStart.
     ''' </summary>
-    Friend Shared Function Analyze(ByVal documentText As String) As DataGridView
-        Environment.SetEnvironmentVariable("WORD_DOCUMENT", Ui.Write("doc.txt", documentText & vbLf))
+    Friend Shared Function Analyze(ByVal documentText As String, Optional ByVal ending As String = vbLf) As DataGridView
+        Environment.SetEnvironmentVariable("WORD_DOCUMENT", Ui.Write("doc.txt", documentText & ending))
         Ui.LoadSettings()
         Ui.Forms.frmStart.Show()
         Ui.Forms.frmStart.btnAnalyze.PerformClick()
@@ -38,6 +39,22 @@ Public Class AnalysisTests
             Sub()
                 Assert.Equal({"FBI=Federal Bureau of Investigation/Document/False", "NASA=National Aeronautics and Space Administration/Document/False"}, Rows(Analyze(Text)))
                 Assert.Equal("2 acronyms found", Ui.Forms.frmResults.lblAcr.Text)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A connecting word skipped before the fourth letter, a phrase found again for one acronym
+    ''' before another of the same first letter, and a connecting word skipped in words that reach
+    ''' the document's end.
+    ''' </summary>
+    <Theory>
+    <InlineData("Alpha Beta Charlie of Delta Echo (ABCDE) was here.", vbLf, "ABCDE=Alpha Beta Charlie of Delta Echo/Document/False")>
+    <InlineData("The Board of Directors (BD) met. The Board of Directors (BOD) met again.", vbLf, "BD=Board of Directors/Document/False|BOD=Board of Directors/Document/False")>
+    <InlineData("We met the BDX today. Board of Directors", "", "BDX=//False")>
+    Public Sub ConnectingWordsAreSkippedOncePerPhrase(ByVal documentText As String, ByVal ending As String, ByVal expected As String)
+        Ui.Run(
+            Sub()
+                Assert.Equal(expected.Split("|"c), Rows(Analyze(documentText, ending)))
             End Sub)
     End Sub
 

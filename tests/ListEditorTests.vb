@@ -2,9 +2,12 @@ Imports ElreFen
 
 Public Class ListEditorTests
 
-    Private Shared Function OpenSettings(ByVal tab As String) As frmSettings
+    ''' <summary>
+    ''' Opens Settings on the tab, with the Space project list or the given settings lines of lists.
+    ''' </summary>
+    Private Shared Function OpenSettings(ByVal tab As String, Optional ByVal lists As String = Nothing) As frmSettings
         Ui.Write("Settings.txt", "version,4.50.0.0" & vbCrLf & "False><NotDefined><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
-                 "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True" & vbCrLf & "Space><1><" & Ui.Folder)
+                 "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True" & vbCrLf & If(lists, "Space><1><" & Ui.Folder))
         Ui.LoadSettings()
         Ui.Forms.frmStart.Show()
         Ui.Forms.frmStart.SettingsToolStripMenuItem1.PerformClick()
@@ -37,12 +40,12 @@ Public Class ListEditorTests
 
     ''' <summary>
     ''' Shows the White List or the Space project list, adds ESA with two definitions, unticks the
-    ''' second and updates the list.
+    ''' second, adds FBI with two definitions below its empty own one and updates the list.
     ''' </summary>
     <Theory>
     <InlineData("tabWhite", "Whitelist.txt")>
     <InlineData("tabProj", "Space.txt")>
-    Public Sub AnAcronymAddedWithOneDefinitionUntickedKeepsTheTickedOne(ByVal tab As String, ByVal list As String)
+    Public Sub AcronymsAddedKeepTheirTickedDefinitions(ByVal tab As String, ByVal list As String)
         Ui.Run(
             Sub()
                 Ui.Write(list, "NASA,National Aeronautics and Space Administration" & vbCrLf)
@@ -64,8 +67,44 @@ Public Class ListEditorTests
                 Ui.Type(table, "Definition" & p, 2, "Extra Second Answer")
                 table("Sel" & p, 2).Value = False
                 Assert.Equal(Drawing.Color.Gray, table("Definition" & p, 2).Style.ForeColor)
+                If white Then settings.AddNewAcronymToolStripMenuItem3.PerformClick() Else settings.AddNewAcronymToolStripMenuItem4.PerformClick()
+                Ui.Type(table, "Acronym" & p, 3, "FBI")
+                For Each definition In {"Federal Bureau of Investigation", "Fine Bank Inc."}
+                    If white Then settings.AddNewDefinitionToolStripMenuItem1.PerformClick() Else settings.AddNewDefinitionToolStripMenuItem2.PerformClick()
+                    Ui.Type(table, "Definition" & p, table.CurrentCell.RowIndex, definition)
+                Next
                 If white Then settings.btnWhite.PerformClick() Else settings.btnProject.PerformClick()
-                Assert.Equal("NASA,National Aeronautics and Space Administration" & vbCrLf & "ESA,European Space Agency" & vbCrLf, Ui.Read(list))
+                Assert.Equal("NASA,National Aeronautics and Space Administration" & vbCrLf & "ESA,European Space Agency" & vbCrLf & "FBI,Federal Bureau of Investigation,Fine Bank Inc." & vbCrLf, Ui.Read(list))
+                Assert.Empty(Ui.Messages)
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Shows a list whose lines hold an acronym with no definition, one with ten definitions and
+    ''' that acronym followed by a digit, gives the first acronym a definition and updates the list.
+    ''' </summary>
+    <Theory>
+    <InlineData("tabWhite", "Whitelist.txt")>
+    <InlineData("tabProj", "Space.txt")>
+    Public Sub EveryListLineIsShownAndKeptInItsOrder(ByVal tab As String, ByVal list As String)
+        Ui.Run(
+            Sub()
+                Dim ten As String = "AB," & String.Join(",", Enumerable.Range(1, 10).Select(Function(n) "Definition " & n)) & vbCrLf
+                Ui.Write(list, "ABC" & vbCrLf & ten & "AB1,Another One" & vbCrLf)
+                Dim settings As frmSettings = OpenSettings(tab)
+                Dim white As Boolean = tab = "tabWhite"
+                Dim p As String = If(white, "W", "P")
+                Dim table As DataGridView = If(white, settings.tableWhite, settings.tableProject)
+                If white Then
+                    settings.btnWhite.PerformClick()
+                Else
+                    settings.cmbProj.SelectedItem = "Space"
+                    settings.btnProject.PerformClick()
+                End If
+                Assert.Equal("ABC", table("Acronym" & p, 11).Value)
+                Ui.Type(table, "Definition" & p, 11, "Alpha Beta Code")
+                If white Then settings.btnWhite.PerformClick() Else settings.btnProject.PerformClick()
+                Assert.Equal(ten & "AB1,Another One" & vbCrLf & "ABC,Alpha Beta Code" & vbCrLf, Ui.Read(list))
                 Assert.Empty(Ui.Messages)
             End Sub)
     End Sub
@@ -113,6 +152,49 @@ Public Class ListEditorTests
                 Assert.DoesNotContain("Moon", Ui.Read("Settings.txt"))
                 Assert.DoesNotContain(CObj("Moon"), settings.clbProjSearch.Items.Cast(Of Object))
                 Assert.False(File.Exists(Path.Combine(folder, "Moon.txt")))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Check All leaves the built-in list's tick alone; removing two lists unticks their hidden
+    ''' rows; a list added afterwards shows every list once, unticked, and checks its own item, and
+    ''' so does Settings opened again.
+    ''' </summary>
+    <Fact>
+    Public Sub AListAddedAfterARemovalShowsEveryListOnceUnticked()
+        Ui.Run(
+            Sub()
+                Dim folder As String = Ui.Folder
+                Dim settings As frmSettings = OpenSettings("tabSearch", "Alpha><1><" & folder & vbCrLf & "Beta><0><" & folder & vbCrLf & "Gamma><1><" & folder & vbCrLf & "NASA><1><Built-in Project List")
+                settings.btnAddRemProj.PerformClick()
+                Ui.Pump(50)
+                Dim manage As frmAddRemProj = Ui.Forms.frmAddRemProj
+                Dim ticks As Func(Of Object()) = Function() Enumerable.Range(0, manage.dgvProj.RowCount).Select(Function(r) CObj(manage.dgvProj("state", r).Value = True)).ToArray()
+                manage.CheckAllToolStripMenuItem.PerformClick()
+                Assert.Equal({True, True, True, False}, ticks())
+                manage.UncheckAllToolStripMenuItem.PerformClick()
+                Tick(manage.dgvProj, 0)
+                Tick(manage.dgvProj, 1)
+                Ui.Answers.Enqueue(DialogResult.Yes)
+                manage.btnRemProj.PerformClick()
+                Assert.Equal({False, False, False, False}, ticks())
+                Assert.False(manage.btnRemProj.Enabled)
+                manage.CheckAllToolStripMenuItem.PerformClick()
+                Assert.Equal({False, False, True, False}, ticks())
+                manage.UncheckAllToolStripMenuItem.PerformClick()
+                manage.txtAddProj.Text = "Delta"
+                Ui.Folders.Enqueue(folder)
+                manage.btnAddProj.PerformClick()
+                Assert.Equal({"Delta", "Gamma", "NASA"}, Enumerable.Range(0, manage.dgvProj.RowCount).Select(Function(r) CStr(manage.dgvProj("projName", r).Value)))
+                Assert.Equal({False, False, False}, ticks())
+                Assert.True(manage.dgvProj.Rows.Cast(Of DataGridViewRow).All(Function(row) row.Visible))
+                Assert.Equal({"Delta", "Gamma", "NASA (Built-in list)"}, settings.clbProjSearch.CheckedItems.Cast(Of Object))
+                manage.btnOK.PerformClick()
+                settings.btnDAok.PerformClick()
+                Ui.Pump(50)
+                Ui.Forms.frmStart.SettingsToolStripMenuItem1.PerformClick()
+                Ui.Pump(50)
+                Assert.Equal({"Delta", "Gamma", "NASA (Built-in list)"}, Ui.Forms.frmSettings.clbProjSearch.CheckedItems.Cast(Of Object))
             End Sub)
     End Sub
 

@@ -20,6 +20,17 @@ Public Class SettingsFileTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyFirstLineRebuildsTheSettings()
+        Ui.Run(
+            Sub()
+                Ui.Write("Settings.txt", vbCrLf & "False" & vbCrLf)
+                ReadSettings()
+                Assert.StartsWith("version,", Ui.Read("Settings.txt"))
+                Assert.Equal({True, False}, {BL, WL})
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnOldSevenFieldLayoutTakesTheDefaults()
         Ui.Run(
             Sub()

@@ -123,6 +123,40 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ACancelledBackupRecordsNoBackupDate()
+        Ui.Run(
+            Sub()
+                Ui.LoadSettings()
+                Ui.Forms.frmStart.Show()
+                Ui.Answers.Enqueue(DialogResult.Cancel)
+                Ui.Forms.frmStart.BackupDatabaseToolStripMenuItem.PerformClick()
+                Ui.Pump()
+                Assert.Equal({"Please select the backup folder location"}, Ui.Messages)
+                Assert.StartsWith("False><NotDefined><><><", SavedLine(1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheResultsWithAutomaticBackupOnBacksUpBeforeTheProgramEnds()
+        Ui.Run(
+            Sub()
+                Dim backup As String = Directory.CreateDirectory(Path.Combine(Ui.Folder, "backup")).FullName
+                Ui.Write("Settings.txt", "version,4.50.0.0" & vbCrLf & "True><" & backup & "><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
+                         "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True")
+                AnalysisTests.Analyze(AnalysisTests.Text)
+                Ui.Forms.frmResults.Close()
+                Ui.Pump()
+                Assert.True(File.Exists(Path.Combine(backup, "Settings.txt")))
+                Assert.NotNull(Ui.OpenForm("frmBackupResults"))
+                ' The program, whose main form is the hidden startup form, ends only with the results.
+                Assert.NotNull(Application.OpenForms("frmstartup"))
+                Ui.Forms.frmBackupResults.Button1.PerformClick()
+                Ui.Pump(50)
+                Assert.Null(Application.OpenForms("frmstartup"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WelcomeContinueSavesTheChosenBuiltInListsAndOpensStart()
         Ui.Run(
             Sub()
