@@ -572,9 +572,8 @@ Partial Public Class frmSettings
         errorSeverity = 2
 
         Try
-            ' A RowIndex of -1 is the column header row and a ColumnIndex of -1 the row header
-            ' column, neither of which has an AddRem cell.
-            If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
+            ' A RowIndex of -1 is the column header row, which has no AddRem cell.
+            If e.RowIndex >= 0 Then
                 If tableBlack.Columns(e.ColumnIndex).Name = "AddRem" Then
                     ' The tooltip describes what a click will do next: a row currently marked
                     ' Apply would be removed, and a row marked Cancel would be added back.

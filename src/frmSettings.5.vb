@@ -80,7 +80,7 @@ Partial Public Class frmSettings
         Dim i As Integer
         Try
             aut = True
-            If Not e.RowIndex < 0 And Not e.ColumnIndex < 0 Then
+            If Not e.RowIndex < 0 Then
                 If tableWhite.Columns(e.ColumnIndex).Name = "AddRemW" Then
                     If tableWhite("AddRemW", e.RowIndex).Value Is Apply Then
                         tableWhite("AddRemW", e.RowIndex).Value = Cancel
@@ -178,7 +178,7 @@ Partial Public Class frmSettings
     Private Sub tableWhite_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles tableWhite.CellMouseMove
         errorNum = 228 : userMessage = "" : errorSeverity = 2
         Try
-            If Not e.RowIndex < 0 And Not e.ColumnIndex < 0 Then
+            If Not e.RowIndex < 0 Then
                 If tableWhite.Columns(e.ColumnIndex).Name = "AddRemW" Then
                     If tableWhite("AddRemW", e.RowIndex).Value Is Apply Then
                         tableWhite("AddRemW", e.RowIndex).ToolTipText = "Click to remove"

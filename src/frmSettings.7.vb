@@ -472,7 +472,7 @@ Partial Public Class frmSettings
         errorSeverity = 2
         Try
             aut = True
-            If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
+            If e.RowIndex >= 0 Then
                 If tableProject.Columns(e.ColumnIndex).Name = "AddRemP" Then
                     ' Only head rows hold Apply or Cancel, so clicking the icon of any other row
                     ' changes nothing. Removing grays the acronym and every definition of the
@@ -582,7 +582,7 @@ Partial Public Class frmSettings
         userMessage = ""
         errorSeverity = 2
         Try
-            If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
+            If e.RowIndex >= 0 Then
                 If tableProject.Columns(e.ColumnIndex).Name = "AddRemP" Then
                     If tableProject("AddRemP", e.RowIndex).Value Is Apply Then
                         ' The tooltip follows the current state; rows without Apply or Cancel get
