@@ -661,16 +661,15 @@ exitSettings:
                 End If
             Next x
 
-            Dim objStreamWriter As System.IO.StreamWriter
             Try
-                'Create the file
-                objStreamWriter = System.IO.File.CreateText(savedFileName)
+                'Create the file; Using closes it also when the write fails
+                Using objStreamWriter As System.IO.StreamWriter = System.IO.File.CreateText(savedFileName)
 
                 'Write the text
                 objStreamWriter.Write(tempDoc)
 
                 'Close the file.
-                objStreamWriter.Close()
+                End Using
             Catch ex As Exception
                 MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, AppTitle)
             End Try
