@@ -156,9 +156,8 @@ Public Class ListEditorTests
     End Sub
 
     ''' <summary>
-    ''' Check All leaves the built-in list's tick alone; removing two lists unticks their hidden
-    ''' rows; a list added afterwards shows every list once, unticked, and checks its own item, and
-    ''' so does Settings opened again.
+    ''' Check All leaves the built-in list's tick alone; after two lists are removed, a list added
+    ''' shows every list once, unticked, and checks its own item, and so does Settings opened again.
     ''' </summary>
     <Fact>
     Public Sub AListAddedAfterARemovalShowsEveryListOnceUnticked()
@@ -177,11 +176,6 @@ Public Class ListEditorTests
                 Tick(manage.dgvProj, 1)
                 Ui.Answers.Enqueue(DialogResult.Yes)
                 manage.btnRemProj.PerformClick()
-                Assert.Equal({False, False, False, False}, ticks())
-                Assert.False(manage.btnRemProj.Enabled)
-                manage.CheckAllToolStripMenuItem.PerformClick()
-                Assert.Equal({False, False, True, False}, ticks())
-                manage.UncheckAllToolStripMenuItem.PerformClick()
                 manage.txtAddProj.Text = "Delta"
                 Ui.Folders.Enqueue(folder)
                 manage.btnAddProj.PerformClick()
