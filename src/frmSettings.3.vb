@@ -334,9 +334,8 @@ Partial Public Class frmSettings
                 ContextMenuStrip1.Enabled = True
                 If File.Exists(BLloc + "\Blacklist.txt") Then
 
-                    Dim BlackSR As StreamReader = Nothing
                     Try
-                        BlackSR = File.OpenText(BLloc + "\Blacklist.txt")
+                        Using BlackSR As StreamReader = File.OpenText(BLloc + "\Blacklist.txt")
                         x = 0
                         While BlackSR.Peek() <> -1
                             tableBlack.Rows.Add()
@@ -360,13 +359,12 @@ Partial Public Class frmSettings
                             frmSaving.Close()
                             MsgBox("Black List is empty", MsgBoxStyle.OkOnly, AppTitle)
                         End If
-                        BlackSR.Close()
+                        End Using
 
                     Catch ex As Exception
                         MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, AppTitle)
                         ' A list read only in part is not shown, and the mode stays display, so no
                         ' update can write the part over the file.
-                        If BlackSR IsNot Nothing Then BlackSR.Close()
                         tableBlack.Rows.Clear() : x = -1
                     End Try
 
