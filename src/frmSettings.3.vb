@@ -468,9 +468,8 @@ Partial Public Class frmSettings
                 tableBlack.Rows.Clear()
                 If File.Exists(BLloc + "\Blacklist.txt") Then
 
-                    Dim BlackSR As StreamReader
                     Try
-                        BlackSR = File.OpenText(BLloc + "\Blacklist.txt")
+                        Using BlackSR As StreamReader = File.OpenText(BLloc + "\Blacklist.txt")
                         x = 0
                         While BlackSR.Peek() <> -1
                             tableBlack.Rows.Add()
@@ -485,10 +484,13 @@ Partial Public Class frmSettings
                             MsgBox("Black List is empty", MsgBoxStyle.OkOnly, AppTitle)
                         End If
 
-                        BlackSR.Close()
+                        End Using
 
                     Catch ex As Exception
                         MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, AppTitle)
+                        ' A list read back only in part is not shown, and the mode returns to
+                        ' display, so no update can write the part over the file.
+                        tableBlack.Rows.Clear() : x = 0 : btnBlack.Text = "Display Black List"
                     End Try
 
                     tableBlack.Sort(tableBlack.Columns("Acronym"), System.ComponentModel.ListSortDirection.Ascending)

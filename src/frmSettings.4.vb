@@ -248,6 +248,9 @@ Partial Public Class frmSettings
                         End Using
                     Catch ex As Exception
                         MsgBox(ex.Message.ToString(), vbExclamation, AppTitle)
+                        ' A list read back only in part is not shown, and the mode returns to
+                        ' display, so no update can write the part over the file.
+                        tableWhite.Rows.Clear() : btnWhite.Text = "Display White List"
                     End Try
                     ' WhiteNum stays 0 if reading throws before any line is added, so a read error
                     ' also ends in the empty-list message.

@@ -363,6 +363,9 @@ Partial Public Class frmSettings
                         End Using
                     Catch Ex As Exception
                         MsgBox(Ex.Message.ToString, vbExclamation + vbOKOnly, AppTitle)
+                        ' A list read back only in part is not shown, and the mode returns to
+                        ' display, so no update can write the part over the file.
+                        tableProject.Rows.Clear() : btnProject.Text = "Display Project List"
                     End Try
                     If ProjNum = 0 Then
                         frmSettingsUpdate = False
