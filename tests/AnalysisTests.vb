@@ -78,8 +78,7 @@ Public Class AnalysisTests
             Sub()
                 Ui.Write("Whitelist.txt", "NASA,National Air Show%%% Inc." & vbCrLf)
                 Ui.Write("Blacklist.txt", "FBI" & vbCrLf)
-                Ui.Write("Settings.txt", "version,4.50.0.0" & vbCrLf & "False><NotDefined><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
-                         "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True" & vbCrLf & "Space><1><" & Ui.Folder)
+                Ui.WriteSettings()
                 Ui.Write("Space.txt", "NASA,National Aeronautics and Space Administration,Not A Space Agency" & vbCrLf)
                 Assert.Equal({"NASA=National Air Show, Inc./White List/True", "=National Aeronautics and Space Administration/Space" & vbCr & "Document/True", "=Not A Space Agency/Space/True"}, Rows(Analyze(Text)))
             End Sub)

@@ -36,8 +36,7 @@ Public Class ContinueTests
             Sub()
                 Ui.Write("Whitelist.txt", "CIA,Central Intelligence Agency" & vbCrLf & "NASA,National Air Show%%% Inc." & vbCrLf)
                 Ui.Write("Blacklist.txt", "ABC" & vbCrLf)
-                Ui.Write("Settings.txt", "version,4.50.0.0" & vbCrLf & "False><NotDefined><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
-                         "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True" & vbCrLf & "Space><1><" & Ui.Folder)
+                Ui.WriteSettings()
                 Dim table As DataGridView = AnalysisTests.Analyze(AnalysisTests.Text)
                 Dim nasa As Integer = AnalysisTests.Row(table, "NASA")
                 table.Item("Addtodb", nasa).Value = "White List"

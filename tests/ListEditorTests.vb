@@ -6,8 +6,7 @@ Public Class ListEditorTests
     ''' Opens Settings on the tab, with the Space project list or the given settings lines of lists.
     ''' </summary>
     Private Shared Function OpenSettings(ByVal tab As String, Optional ByVal lists As String = Nothing) As frmSettings
-        Ui.Write("Settings.txt", "version,4.50.0.0" & vbCrLf & "False><NotDefined><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
-                 "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True" & vbCrLf & If(lists, "Space><1><" & Ui.Folder))
+        Ui.WriteSettings(lists)
         Ui.LoadSettings()
         Ui.Forms.frmStart.Show()
         Ui.Forms.frmStart.SettingsToolStripMenuItem1.PerformClick()
@@ -15,6 +14,20 @@ Public Class ListEditorTests
         settings.TabControl1.SelectedTab = settings.TabControl1.TabPages(tab)
         Ui.Pump(50)
         Return settings
+    End Function
+
+    ''' <summary>
+    ''' Opens Settings on the White List (tabWhite) or the Space project list (tabProj) and shows
+    ''' the list in its grid; the button returned writes the grid to the list when clicked again.
+    ''' </summary>
+    Private Shared Function ShowList(ByVal tab As String, ByRef settings As frmSettings, ByRef table As DataGridView) As Button
+        settings = OpenSettings(tab)
+        Dim white As Boolean = tab = "tabWhite"
+        table = If(white, settings.tableWhite, settings.tableProject)
+        If Not white Then settings.cmbProj.SelectedItem = "Space"
+        Dim listButton As Button = If(white, settings.btnWhite, settings.btnProject)
+        listButton.PerformClick()
+        Return listButton
     End Function
 
     <Fact>
@@ -49,18 +62,11 @@ Public Class ListEditorTests
         Ui.Run(
             Sub()
                 Ui.Write(list, "NASA,National Aeronautics and Space Administration" & vbCrLf)
-                Dim settings As frmSettings = OpenSettings(tab)
+                Dim settings As frmSettings = Nothing, table As DataGridView = Nothing
+                Dim listButton As Button = ShowList(tab, settings, table)
                 Dim white As Boolean = tab = "tabWhite"
                 Dim p As String = If(white, "W", "P")
-                Dim table As DataGridView = If(white, settings.tableWhite, settings.tableProject)
-                If white Then
-                    settings.btnWhite.PerformClick()
-                    settings.AddNewAcronymToolStripMenuItem3.PerformClick()
-                Else
-                    settings.cmbProj.SelectedItem = "Space"
-                    settings.btnProject.PerformClick()
-                    settings.AddNewAcronymToolStripMenuItem4.PerformClick()
-                End If
+                If white Then settings.AddNewAcronymToolStripMenuItem3.PerformClick() Else settings.AddNewAcronymToolStripMenuItem4.PerformClick()
                 Ui.Type(table, "Acronym" & p, 1, "ESA")
                 Ui.Type(table, "Definition" & p, 1, "European Space Agency")
                 If white Then settings.AddNewDefinitionToolStripMenuItem1.PerformClick() Else settings.AddNewDefinitionToolStripMenuItem2.PerformClick()
@@ -73,7 +79,7 @@ Public Class ListEditorTests
                     If white Then settings.AddNewDefinitionToolStripMenuItem1.PerformClick() Else settings.AddNewDefinitionToolStripMenuItem2.PerformClick()
                     Ui.Type(table, "Definition" & p, table.CurrentCell.RowIndex, definition)
                 Next
-                If white Then settings.btnWhite.PerformClick() Else settings.btnProject.PerformClick()
+                listButton.PerformClick()
                 Assert.Equal("NASA,National Aeronautics and Space Administration" & vbCrLf & "ESA,European Space Agency" & vbCrLf & "FBI,Federal Bureau of Investigation,Fine Bank Inc." & vbCrLf, Ui.Read(list))
                 Assert.Empty(Ui.Messages)
             End Sub)
@@ -91,19 +97,12 @@ Public Class ListEditorTests
             Sub()
                 Dim ten As String = "AB," & String.Join(",", Enumerable.Range(1, 10).Select(Function(n) "Definition " & n)) & vbCrLf
                 Ui.Write(list, "ABC" & vbCrLf & ten & "AB1,Another One" & vbCrLf)
-                Dim settings As frmSettings = OpenSettings(tab)
-                Dim white As Boolean = tab = "tabWhite"
-                Dim p As String = If(white, "W", "P")
-                Dim table As DataGridView = If(white, settings.tableWhite, settings.tableProject)
-                If white Then
-                    settings.btnWhite.PerformClick()
-                Else
-                    settings.cmbProj.SelectedItem = "Space"
-                    settings.btnProject.PerformClick()
-                End If
+                Dim settings As frmSettings = Nothing, table As DataGridView = Nothing
+                Dim listButton As Button = ShowList(tab, settings, table)
+                Dim p As String = If(tab = "tabWhite", "W", "P")
                 Assert.Equal("ABC", table("Acronym" & p, 11).Value)
                 Ui.Type(table, "Definition" & p, 11, "Alpha Beta Code")
-                If white Then settings.btnWhite.PerformClick() Else settings.btnProject.PerformClick()
+                listButton.PerformClick()
                 Assert.Equal(ten & "AB1,Another One" & vbCrLf & "ABC,Alpha Beta Code" & vbCrLf, Ui.Read(list))
                 Assert.Empty(Ui.Messages)
             End Sub)

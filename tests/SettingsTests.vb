@@ -104,8 +104,7 @@ Public Class SettingsTests
         Ui.Run(
             Sub()
                 Dim backup As String = Directory.CreateDirectory(Path.Combine(Ui.Folder, "backup")).FullName
-                Ui.Write("Settings.txt", "version,4.50.0.0" & vbCrLf & "False><" & backup & "><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
-                         "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True" & vbCrLf & "Space><1><" & Ui.Folder)
+                Ui.WriteSettings(backup:="False><" & backup)
                 Ui.Write("Blacklist.txt", "ABC" & vbCrLf)
                 Ui.Write("Whitelist.txt", "NASA,National Aeronautics and Space Administration" & vbCrLf)
                 Ui.Write("Space.txt", "ESA,European Space Agency" & vbCrLf)
@@ -141,8 +140,7 @@ Public Class SettingsTests
         Ui.Run(
             Sub()
                 Dim backup As String = Directory.CreateDirectory(Path.Combine(Ui.Folder, "backup")).FullName
-                Ui.Write("Settings.txt", "version,4.50.0.0" & vbCrLf & "True><" & backup & "><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
-                         "True><" & Ui.Folder & vbCrLf & "True><" & Ui.Folder & vbCrLf & "True")
+                Ui.WriteSettings("", "True><" & backup)
                 AnalysisTests.Analyze(AnalysisTests.Text)
                 Ui.Forms.frmResults.Close()
                 Ui.Pump()

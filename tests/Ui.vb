@@ -113,6 +113,15 @@ Friend Class Ui
         Return file
     End Function
 
+    ''' <summary>
+    ''' Writes a current Settings.txt: the backup fields given, every other option at its default,
+    ''' both lists in the working folder, then the project lines, by default the Space list there.
+    ''' </summary>
+    Public Shared Sub WriteSettings(Optional ByVal projects As String = Nothing, Optional ByVal backup As String = "False><NotDefined")
+        Write("Settings.txt", "version,4.50.0.0" & vbCrLf & backup & "><><><True><True><True><True><None><True><abbreviations><False><False><False><False" & vbCrLf &
+              "True><" & Folder & vbCrLf & "True><" & Folder & vbCrLf & "True" & vbCrLf & If(projects, "Space><1><" & Folder))
+    End Sub
+
     Public Shared Function Read(ByVal name As String) As String
         Return IO.File.ReadAllText(Path.Combine(Folder, name))
     End Function
