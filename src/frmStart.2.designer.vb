@@ -1,4 +1,0 @@
-Partial Class frmStart
-    Inherits System.Windows.Forms.Form
-
-End Class
