@@ -36,7 +36,7 @@ Public Class frmBackupResults
                         dgvBackup.Item("Pic", TableRow).Value = NotDone
                     End If
                     dgvBackup.Item("Result", TableRow).Value = exceptions(i, 1)
-                    TableRow = CShort(TableRow + 1)
+                    TableRow = TableRow + 1
                 End If
             Next
         Catch ex As Exception

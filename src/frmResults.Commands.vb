@@ -9,7 +9,6 @@ Partial Public Class frmResults
         errorNum = 341 : userMessage = "" : errorSeverity = 3
 
         Dim tempCell As DataGridViewComboBoxCell
-        Dim t_f As Boolean
 
         Try
             'add a row
@@ -69,7 +68,7 @@ Partial Public Class frmResults
                 ' click on a menu of this form.
                 System.Windows.Forms.Application.DoEvents()
 
-                tblResults.Rows(RowCount - 1).Cells(CInt(color1)).Style.BackColor = col
+                tblResults.Rows(RowCount - 1).Cells(color1).Style.BackColor = col
 
             Next color1
 
@@ -84,8 +83,7 @@ Partial Public Class frmResults
 
         Catch ex As Exception
             'Call error-handling routine
-            t_f = True
-            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, t_f)
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, True)
         End Try
 
 
@@ -110,7 +108,6 @@ Partial Public Class frmResults
         Dim TempColor As Color
         ' Row indexes are kept in Short here, so row numbers above 32767 do not fit.
         Dim RowNum, Indi, NewIndi, EndIndi As Short
-        Dim t_f As Boolean
 
         Try
             Dim RowCount As Short = tblResults.RowCount()
@@ -167,9 +164,9 @@ Partial Public Class frmResults
                 End If
             End If
 
-            ' A block holds at most 50 definitions. DefNum counts the acronym row's own definition
-            ' too.
-            If strToInt(tblResults.Item("DefNum", Indi).Value) = 50 Then
+            ' A block holds at most DefMax definitions. DefNum counts the acronym row's own
+            ' definition too.
+            If strToInt(tblResults.Item("DefNum", Indi).Value) = DefMax Then
                 MsgBox("The maximum allowed number of definitions is 50." _
                        & vbCr & "Please modify one of existing definitions.", CType(MsgBoxStyle.Information + _
                        MsgBoxStyle.OkOnly, MsgBoxStyle), Nothing)
@@ -186,10 +183,10 @@ Partial Public Class frmResults
             Else
                 errorNum = 438
                 ' Last row of the block: with DefNum n, the block spans Indi to Indi + n - 1.
-                EndIndi = CShort(Indi + strToInt(tblResults.Item("DefNum", Indi).Value) - 1)
+                EndIndi = Indi + strToInt(tblResults.Item("DefNum", Indi).Value) - 1
             End If
 
-            NewIndi = CShort(EndIndi + 1)
+            NewIndi = EndIndi + 1
             ' Appending when the block ends the table and inserting otherwise puts the new row
             ' directly under its block, so blocks stay contiguous.
             If EndIndi = RowCount - 1 Then
@@ -212,13 +209,13 @@ Partial Public Class frmResults
             Else
                 errorNum = 443
                 ' NewIndi is reused here as a count, not a row index.
-                NewIndi = CShort(strToInt(tblResults.Item("DefNum", Indi).Value))
+                NewIndi = strToInt(tblResults.Item("DefNum", Indi).Value)
                 errorNum = 444
                 tblResults.Item("DefNum", Indi).Value = CStr(NewIndi + 1)
             End If
 
             errorNum = 445
-            NewIndi = CShort(strToInt(tblResults.Item("DefNum", Indi).Value))
+            NewIndi = strToInt(tblResults.Item("DefNum", Indi).Value)
             errorNum = 446
             ' The new row's DefCount is its position within the block, which equals the updated
             ' DefNum.
@@ -244,7 +241,7 @@ Partial Public Class frmResults
             For color1 = 0 To 10
                 System.Windows.Forms.Application.DoEvents()
                 errorNum = 453
-                tblResults.Rows(EndIndi + 1).Cells(CInt(color1)).Style.BackColor = TempColor
+                tblResults.Rows(EndIndi + 1).Cells(color1).Style.BackColor = TempColor
 
 
             Next color1
@@ -258,8 +255,7 @@ Partial Public Class frmResults
 
         Catch ex As Exception
             'Call error-handling routine
-            t_f = True
-            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, t_f)
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, True)
         End Try
 
 
@@ -361,7 +357,6 @@ Partial Public Class frmResults
 
         Dim myFName As String
         Dim doctemp() As String
-        Dim t_f As Boolean
 
         Try
             SaveSrt = ""
@@ -378,7 +373,7 @@ Partial Public Class frmResults
             ' example "Report.v2.docx" splits into three parts, the upper bound is 2, and the loop
             ' keeps "Report.v2.", so the dialog offers "Report.v2.dat". A name without any dot, or
             ' an empty one, leaves SaveSrt empty and the dialog offers just "dat".
-            LSArray = CShort(doctemp.GetUpperBound(0))
+            LSArray = doctemp.GetUpperBound(0)
             For i1 = 0 To LSArray - 1
                 System.Windows.Forms.Application.DoEvents()
                 SaveSrt = SaveSrt & doctemp(i1) & "."
@@ -404,8 +399,7 @@ Partial Public Class frmResults
 
         Catch ex As Exception
             'Call error-handling routine
-            t_f = True
-            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, t_f)
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, True)
         End Try
 
 
@@ -425,7 +419,6 @@ Partial Public Class frmResults
 
         Dim myFName As String
         Dim doctemp() As String
-        Dim t_f As Boolean
 
         Try
             SaveSrt = ""
@@ -438,7 +431,7 @@ Partial Public Class frmResults
             'Build the save file path and filename
             'build the save str from doc
             doctemp = Split(doc, ".")
-            LSArray = CShort(doctemp.GetUpperBound(0))
+            LSArray = doctemp.GetUpperBound(0)
             For i1 = 0 To LSArray - 1
                 System.Windows.Forms.Application.DoEvents()
                 SaveSrt = SaveSrt & doctemp(i1) & "."
@@ -455,8 +448,7 @@ Partial Public Class frmResults
 
         Catch ex As Exception
             'Call error-handling routine
-            t_f = True
-            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, t_f)
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, True)
         End Try
 
 
@@ -468,7 +460,6 @@ Partial Public Class frmResults
 
         errorNum = 347 : userMessage = "" : errorSeverity = 3
 
-        Dim t_f As Boolean
 
         Try
             OpenFileDialog1.Filter = "ElreFen Results (*.dat)|*.dat"
@@ -486,8 +477,7 @@ Partial Public Class frmResults
 
         Catch ex As Exception
             'Call error-handling routine
-            t_f = True
-            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, t_f)
+            treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, True)
         End Try
 
 
@@ -498,10 +488,8 @@ Partial Public Class frmResults
     ''' </summary>
     Private Sub MRU0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MRU0.Click
 
-        Dim maFName As String = MRU0.Text
-
         'open the selected recent file
-        Call openFile(maFName)
+        Call openFile(MRU0.Text)
 
     End Sub
 
@@ -510,10 +498,8 @@ Partial Public Class frmResults
     ''' </summary>
     Private Sub MRU1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MRU1.Click
 
-        Dim maFName As String = MRU1.Text
-
         'open the selected recent file
-        Call openFile(maFName)
+        Call openFile(MRU1.Text)
 
 
     End Sub
@@ -523,10 +509,8 @@ Partial Public Class frmResults
     ''' </summary>
     Private Sub MRU2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MRU2.Click
 
-        Dim maFName As String = MRU2.Text
-
         'open the selected recent file
-        Call openFile(maFName)
+        Call openFile(MRU2.Text)
     End Sub
 
     ''' <summary>
@@ -534,10 +518,8 @@ Partial Public Class frmResults
     ''' </summary>
     Private Sub MRU3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MRU3.Click
 
-        Dim maFName As String = MRU3.Text
-
         'open the selected recent file
-        Call openFile(maFName)
+        Call openFile(MRU3.Text)
     End Sub
 
     ''' <summary>

@@ -134,8 +134,8 @@ Partial Public Class frmResults
             If WordsNum < 0 Or Acr = 0 Then                    'WordNum=-1 when no free words were found
                 lblAcr.Text = "0 acronyms found" : lblDef.Visible = False
             Else
-                lblAcr.Text = CInt(Acr) & " acronyms found"    'CInt (Convert To Integer): Acr 
-                lblDef.Text = CInt(Match) & " matches for " & CInt(AcrMatch) & " acronyms were found"
+                lblAcr.Text = Acr & " acronyms found"
+                lblDef.Text = Match & " matches for " & AcrMatch & " acronyms were found"
             End If
             '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
             'POPULATE THE RESULTS TABLE WITH ACRONYMS & DEFINITIONS & ActionFlag & adds a dropdown combo box to "AddDB" cell

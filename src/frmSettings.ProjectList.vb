@@ -231,7 +231,7 @@ Partial Public Class frmSettings
                             ' A head row with DefNumP 0 has had its only definition cleared, so it
                             ' is left out of the file.
                             If strToInt(tableProject("DefNumP", y).Value) > 0 Then
-                                strTemp1 = CType(tableProject("AcronymP", y).Value, String)
+                                strTemp1 = tableProject("AcronymP", y).Value
 
                                 For z = 0 To strToInt(tableProject("DefNumP", y).Value) - 1
                                     Application.DoEvents()
@@ -239,7 +239,7 @@ Partial Public Class frmSettings
                                     ' those still selected and not empty are written.
                                     If tableProject("SelP", y + z).Value = True Then
                                         If tableProject("DefinitionP", y + z).Value <> Nothing Then
-                                            strTemp4 = CType(tableProject("DefinitionP", y + z).Value, String)
+                                            strTemp4 = tableProject("DefinitionP", y + z).Value
                                             ' Commas inside a definition must not reach the file,
                                             ' where the comma separates fields.
                                             strTemp4 = rgxExp1.Replace(strTemp4, "%%%")

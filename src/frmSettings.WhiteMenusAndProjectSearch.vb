@@ -484,7 +484,7 @@ Partial Public Class frmSettings
         End If
         Try
             errorNum = 626
-            TempArray1 = Split(CStr(clbProjSearch.Items.Item(e.Index)), " (Built-in")
+            TempArray1 = Split(clbProjSearch.Items.Item(e.Index), " (Built-in")
             errorNum = 627
             ' Row 0 of newProjects is set to "1" for this item index, and row 1 holds the new
             ' state: "1" for checked, "0" for unchecked. The item index must be within

@@ -1059,7 +1059,7 @@ ContinueNotAcrLoop:
                 ' The shares of stages 8 and 12 are spread over the words in proportion. For
                 ' example, if the two shares add up to 18 and the loop is at word 500 of 1000,
                 ' Prog is 9.
-                Prog = CInt((DisplayWeights(8, 2) + DisplayWeights(12, 2)) * (CDbl(Temp4) / CDbl(WordsNum + 1)))
+                Prog = (DisplayWeights(8, 2) + DisplayWeights(12, 2)) * (Temp4 / (WordsNum + 1))
                 If Prog > (DisplayWeights(8, 2) + DisplayWeights(12, 2)) Then Prog = (DisplayWeights(8, 2) + DisplayWeights(12, 2))
                 If sbrValueTemp + Prog >= 100 Then
                     sbr1.Value = 100
@@ -1071,10 +1071,10 @@ ContinueNotAcrLoop:
 
             ' After the loop the bar is set from the saved base plus both shares, so per-word
             ' rounding doesn't carry over.
-            If CShort(sbrValueTemp + DisplayWeights(8, 2)) + DisplayWeights(12, 2) >= 100 Then
+            If sbrValueTemp + DisplayWeights(8, 2) + DisplayWeights(12, 2) >= 100 Then
                 sbr1.Value = 100
             Else
-                sbr1.Value = CShort(sbrValueTemp + DisplayWeights(8, 2)) + DisplayWeights(12, 2)
+                sbr1.Value = sbrValueTemp + DisplayWeights(8, 2) + DisplayWeights(12, 2)
             End If
             sbr2.Text = sbr1.Value.ToString() + "%"
 
@@ -2386,7 +2386,7 @@ ContinueAcrLoop2:
                     errorNum = 181
                     ' Stage 11's share is spread over the words the same way as the earlier
                     ' stage.
-                    Prog = CInt(DisplayWeights(11, 2) * (CDbl(Temp4) / CDbl(WordsNum + 1)))
+                    Prog = DisplayWeights(11, 2) * (Temp4 / (WordsNum + 1))
                     If Prog > DisplayWeights(11, 2) Then Prog = DisplayWeights(11, 2)
                     errorNum = 182
                     Try
