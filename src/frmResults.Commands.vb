@@ -352,14 +352,14 @@ Partial Public Class frmResults
         errorNum = 345 : userMessage = "" : errorSeverity = 3
 
 
-        Dim SaveSrt As String
+        Dim SaveName As String
         Dim i1, LSArray As Short
 
         Dim myFName As String
         Dim doctemp() As String
 
         Try
-            SaveSrt = ""
+            SaveName = ""
 
             'set up the save dialog
             SaveFileDialog1.Filter = "ElreFen Results (*.dat)|*.dat"
@@ -372,15 +372,15 @@ Partial Public Class frmResults
             ' The default name is the document name with its last extension swapped for dat. For
             ' example "Report.v2.docx" splits into three parts, the upper bound is 2, and the loop
             ' keeps "Report.v2.", so the dialog offers "Report.v2.dat". A name without any dot, or
-            ' an empty one, leaves SaveSrt empty and the dialog offers just "dat".
+            ' an empty one, leaves SaveName empty and the dialog offers just "dat".
             LSArray = doctemp.GetUpperBound(0)
             For i1 = 0 To LSArray - 1
                 System.Windows.Forms.Application.DoEvents()
-                SaveSrt = SaveSrt & doctemp(i1) & "."
+                SaveName = SaveName & doctemp(i1) & "."
             Next i1
 
             'build the myfname
-            SaveFileDialog1.FileName = SaveSrt + "dat"
+            SaveFileDialog1.FileName = SaveName + "dat"
 
             If savedDocOpened Then
                 myFName = saveDocName
@@ -414,14 +414,14 @@ Partial Public Class frmResults
         errorNum = 346 : userMessage = "" : errorSeverity = 3
 
 
-        Dim SaveSrt As String
+        Dim SaveName As String
         Dim i1, LSArray As Short
 
         Dim myFName As String
         Dim doctemp() As String
 
         Try
-            SaveSrt = ""
+            SaveName = ""
 
             'set up the save dialog
             SaveFileDialog1.Filter = "ElreFen Results (*.dat)|*.dat"
@@ -434,11 +434,11 @@ Partial Public Class frmResults
             LSArray = doctemp.GetUpperBound(0)
             For i1 = 0 To LSArray - 1
                 System.Windows.Forms.Application.DoEvents()
-                SaveSrt = SaveSrt & doctemp(i1) & "."
+                SaveName = SaveName & doctemp(i1) & "."
             Next i1
 
             'build the myfname
-            SaveFileDialog1.FileName = SaveSrt + "dat"
+            SaveFileDialog1.FileName = SaveName + "dat"
 
             If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 myFName = SaveFileDialog1.FileName()

@@ -10,9 +10,9 @@ Partial Public Class frmResults
         userMessage = "Failed to load results table"
         errorSeverity = 1 '1-LEVEL 1-NOTIFY&CONTINUE 2-NOTIFY&QUIT 3-NOTIFY&FORCEQUIT 4-QUIT 5-FORCEQUIT 6-PROMPT&CHOICE
         Try
-            Dim Aidx As Integer, AcrIdx As Integer, Zidx As Integer, Xidx As Integer, Uidx As Integer, Vidx As Integer, Apo As Integer, BeforAfter(2 * DefMax + 10) As String
-            Dim i As Integer, Wlog As String, Wext As String, k As Short, AddflagV As Boolean
-            Dim Addff As DataGridViewComboBoxCell, Addff2 As DataGridViewComboBoxCell, Idx0 As Integer, Idx1 As Short, Idx2 As Short
+            Dim Aidx As Integer, AcrIdx As Integer, Zidx As Integer, Xidx As Integer, Uidx As Integer, Vidx As Integer, DocNameLength As Integer, BeforAfter(2 * DefMax + 10) As String
+            Dim i As Integer, DocNameStart As String, DocNameEnd As String, k As Short, IsBuiltIn As Boolean
+            Dim AddToDbCell As DataGridViewComboBoxCell, AddToProjCell As DataGridViewComboBoxCell, Idx0 As Integer, Idx1 As Short, Idx2 As Short
             'defaults (normally this is not necessary, but in case something wrong happens after an update)...
             Busy = "Free" : aut = True
             ' Trial shows Register and hides deactivation, Lite changes nothing here, and any
@@ -121,13 +121,13 @@ Partial Public Class frmResults
             'USER INFORMATION ABOUT THE ACRONYMS
             errorNum = 305 : userMessage = "" : errorSeverity = 3 '1-LEVEL 1-NOTIFY&CONTINUE 2-NOTIFY&QUIT 3-NOTIFY&FORCEQUIT 4-QUIT 5-FORCEQUIT 6-PROMPT&CHOICE
             'DOC INFO...
-            Apo = Len(doc)
+            DocNameLength = Len(doc)
             ' Names longer than 25 characters become the first 14 + "....." + the last 6, which is
             ' 25 characters. This overwrites doc itself.
-            If Apo > 25 Then
-                Wlog = Strings.Left(doc, 14)
-                Wext = Strings.Right(doc, 6)
-                doc = Wlog & "....." & Wext
+            If DocNameLength > 25 Then
+                DocNameStart = Strings.Left(doc, 14)
+                DocNameEnd = Strings.Right(doc, 6)
+                doc = DocNameStart & "....." & DocNameEnd
             End If
             lblDoc.Text = doc
             ' WordsNum is -1 when no free words were found, and then no counts are shown.
@@ -155,13 +155,13 @@ Partial Public Class frmResults
                 tblResults.Item("SearchWeb", Idx0).ToolTipText = "Click to find the definition on the WEB"
                 ' New combo cells are made for each acronym because a grid cell object can belong
                 ' to only one row.
-                errorNum = 307 : Addff = New DataGridViewComboBoxCell : Addff2 = New DataGridViewComboBoxCell
+                errorNum = 307 : AddToDbCell = New DataGridViewComboBoxCell : AddToProjCell = New DataGridViewComboBoxCell
                 If Lite = False Then                 'PRO loaded
-                    With Addff
+                    With AddToDbCell
                         .Items.Add("White List") : .Items.Add("Black List") : .Items.Add("")
                     End With
-                    tblResults.Item("Addtodb", Idx0) = Addff  'provide the dropdown combo box to the "Add to db." cell
-                    With Addff2
+                    tblResults.Item("Addtodb", Idx0) = AddToDbCell  'provide the dropdown combo box to the "Add to db." cell
+                    With AddToProjCell
                         ' Xidx is reused here as a project index. Its row count is no longer
                         ' needed after the rows were added.
                         For Xidx = 0 To NumOfProj - 1
@@ -169,14 +169,14 @@ Partial Public Class frmResults
                             ' Only projects flagged "1" are offered, and built-in projects are
                             ' left out. The trailing empty item lets the user clear a choice.
                             If Projects(0, Xidx) <> Nothing And Projects(1, Xidx) = "1" Then
-                                AddflagV = False
+                                IsBuiltIn = False
                                 For Aidx = 0 To BuiltInProjects.GetUpperBound(0)
                                     Application.DoEvents()
                                     If Projects(0, Xidx) = BuiltInProjects(Aidx, 0) Then
-                                        AddflagV = True : Exit For
+                                        IsBuiltIn = True : Exit For
                                     End If
                                 Next
-                                If AddflagV = False Then .Items.Add(Projects(0, Xidx))
+                                If IsBuiltIn = False Then .Items.Add(Projects(0, Xidx))
                             End If
                         Next Xidx : .Items.Add("")
                     End With
@@ -190,7 +190,7 @@ Partial Public Class frmResults
                 If strToInt(AcrArraySummary(3, i)) > 0 Then 'Total number of Defs equal to Add=definions/acronym
                     If Lite = False Then
                         tblResults.Item("Addtoproj", Idx0).ReadOnly = False
-                        tblResults.Item("Addtoproj", Idx0) = Addff2 'provide the dropdown combo box to the "Add to proj." cell
+                        tblResults.Item("Addtoproj", Idx0) = AddToProjCell 'provide the dropdown combo box to the "Add to proj." cell
                     End If
                     tblResults.Item("DefNum", Idx0).Value = AcrArraySummary(3, i)
                     errorNum = 309

@@ -11,7 +11,7 @@ Partial Public Class frmSettings
 
         Try
 
-            Dim FoudProj As Boolean = False
+            Dim FoundProj As Boolean = False
 
             ' When Lite is set, only frmBuyPRO is shown; nothing is loaded or saved.
             If Lite Then
@@ -34,12 +34,12 @@ Partial Public Class frmSettings
                 ' Projects(0, x) holds the name and Projects(2, x) the folder, giving the file
                 ' "folder\name.txt". An unknown name stops here with the grid shown again.
                 If Projects(0, x) = ProjName Then
-                    FoudProj = True
+                    FoundProj = True
                     FileName = Projects(2, x) + "\" + ProjName + ".txt"
                     Exit For
                 End If
             Next
-            If Not FoudProj Then
+            If Not FoundProj Then
                 MsgBox("Please enter a valid Project Name", , AppTitle)
                 tableProject.Visible = True
                 Busy = "Free" : aut = False

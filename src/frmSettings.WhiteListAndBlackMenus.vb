@@ -187,9 +187,9 @@ Partial Public Class frmSettings
                 End If
 
                 Try
-                    Dim FWh As StreamWriter = File.CreateText(WLloc & "\Whitelist.txt")
-                    FWh.Write(strTemp)
-                    FWh.Close()
+                    Dim objWriter As StreamWriter = File.CreateText(WLloc & "\Whitelist.txt")
+                    objWriter.Write(strTemp)
+                    objWriter.Close()
                 Catch ex1 As Exception
                     messageToDisplay = ex1.Message.ToString() & vbCrLf & "Unable to update the White List." & vbCrLf & "Please verify that you have a write permission to 'C:\Program Files\ElreFen\' folder." & vbCrLf & "Please contact your system administrator to request access."
                     MsgBox(messageToDisplay, vbExclamation, AppTitle)

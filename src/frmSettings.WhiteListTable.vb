@@ -17,36 +17,36 @@ Partial Public Class frmSettings
             tableBlack.Rows.Add()
             tableBlack.AllowUserToAddRows = False
 
-            Dim RC As Integer = tableBlack.RowCount
+            Dim Count As Integer = tableBlack.RowCount
 
-            tableBlack("AddRem", RC - 1).Value = Apply
-            tableBlack("Acronym", RC - 1).ToolTipText = "Click to edit"
+            tableBlack("AddRem", Count - 1).Value = Apply
+            tableBlack("Acronym", Count - 1).ToolTipText = "Click to edit"
 
             'color
-            EvOdd = RC Mod 2
+            EvOdd = Count Mod 2
             If EvOdd = 0 Then
                 col = White
             Else
                 col = Lavender
             End If
-            tableBlack.Rows(RC - 1).Cells(0).Style.BackColor = col
-            tableBlack.Rows(RC - 1).Cells(1).Style.BackColor = col
+            tableBlack.Rows(Count - 1).Cells(0).Style.BackColor = col
+            tableBlack.Rows(Count - 1).Cells(1).Style.BackColor = col
 
-            tableBlack.CurrentCell = tableBlack("AddRem", RC - 1)
+            tableBlack.CurrentCell = tableBlack("AddRem", Count - 1)
 
 
             ' The acronym column narrows by 16 pixels while the vertical scrollbar shows. Its own
             ' Try shows a message for a layout failure instead of passing it to treatError.
             Try
-                Dim STRITEM As VScrollBar = tableBlack.Controls(1)
-                If STRITEM.Visible = True Then
+                Dim scrollBar As VScrollBar = tableBlack.Controls(1)
+                If scrollBar.Visible = True Then
                     tableBlack.Columns("AddRem").Width = 100
                     tableBlack.Columns("Acronym").Width = 357
                 Else
                     tableBlack.Columns("AddRem").Width = 100
                     tableBlack.Columns("Acronym").Width = 373
                 End If
-                STRITEM = Nothing
+                scrollBar = Nothing
             Catch ex As Exception
                 MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, AppTitle)
             End Try
@@ -261,7 +261,7 @@ Partial Public Class frmSettings
 
     Private Sub AddNewAcronymToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewAcronymToolStripMenuItem2.Click
         errorNum = 230 : userMessage = "" : errorSeverity = 2
-        Dim RC As Integer
+        Dim Count As Integer
         Dim i As Short
         Try
             ' Switching row adding back off removes the placeholder row, so RowCount - 1 is the
@@ -270,9 +270,9 @@ Partial Public Class frmSettings
             tableWhite.Rows.Add()
             tableWhite.AllowUserToAddRows = False
 
-            RC = tableWhite.RowCount
+            Count = tableWhite.RowCount
 
-            tableWhite("AddRemW", RC - 1).Value = Apply
+            tableWhite("AddRemW", Count - 1).Value = Apply
 
             'color
             WhiteNum = WhiteNum + 1
@@ -285,14 +285,14 @@ Partial Public Class frmSettings
             ' The white list has seven columns, 0 to 6, each coloured to match.
             For i = 0 To 6
                 Application.DoEvents()
-                tableWhite.Rows(RC - 1).Cells(i).Style.BackColor = col
+                tableWhite.Rows(Count - 1).Cells(i).Style.BackColor = col
             Next
 
             ' A new acronym starts with no definitions counted; entering text in its definition
             ' cell raises both counters to 1.
-            tableWhite("DefCountW", RC - 1).Value = "0"
-            tableWhite("DefNumW", RC - 1).Value = "0"
-            tableWhite.CurrentCell = tableWhite("AddRemW", RC - 1)
+            tableWhite("DefCountW", Count - 1).Value = "0"
+            tableWhite("DefNumW", Count - 1).Value = "0"
+            tableWhite.CurrentCell = tableWhite("AddRemW", Count - 1)
         Catch ex As Exception
             treatError(errorNum, ex, userMessage, errorSeverity, openErrorPage, False)
         End Try

@@ -62,7 +62,7 @@ Module moduleFunctions
             Dim i As Int16
             Dim j As Int16
             Dim temp As String
-            Dim Son() As String
+            Dim fields() As String
 
             ' Slots that the file does not fill stay empty, so a list removed since the last read
             ' is not kept, or shown twice, from what the array held before.
@@ -83,10 +83,10 @@ Module moduleFunctions
                         temp = objStreamReader.ReadLine
                         ' Only the first field is checked. The version text after the comma is not
                         ' read.
-                        Son = Split(temp, ",")
+                        fields = Split(temp, ",")
                         'If not, then recreate that file with any entry
-                        If Son(0) <> "version" Then
-                            Son = Nothing
+                        If fields(0) <> "version" Then
+                            fields = Nothing
                             objStreamReader.Close()
                             ' This jumps past the Lite override and the normal exit into the
                             ' rebuild below. The reader is closed first because the rebuild
@@ -102,20 +102,20 @@ Module moduleFunctions
                         ' updateSettingsFile writes. Any other text raises an exception, which
                         ' ends in treatError. The field order must match the line built in
                         ' updateSettingsFile.
-                        Son = Split(temp, "><")
-                        AutoBackup = Son(0)
-                        BackupLoc = Son(1)
-                        Bdate = Son(2)
-                        Btime = Son(3)
-                        UseNumber = Son(4)
-                        UseSecialChars = Son(5)
-                        UseArticles = Son(6)
+                        fields = Split(temp, "><")
+                        AutoBackup = fields(0)
+                        BackupLoc = fields(1)
+                        Bdate = fields(2)
+                        Btime = fields(3)
+                        UseNumber = fields(4)
+                        UseSecialChars = fields(5)
+                        UseArticles = fields(6)
                         ' The field count on this line identifies the stored layout: 7, 9 or 13
                         ' fields, or otherwise the full 15 that updateSettingsFile writes. Fields
                         ' missing from a shorter layout get fixed defaults. A count outside these
                         ' values takes the last branch, where a line shorter than 15 fields raises
                         ' an exception that goes to treatError.
-                        If Son.Length = 7 Then
+                        If fields.Length = 7 Then
                             'Version 3.0.0 - just adding Plural and Skin
                             UsePlural = True
                             Skin = "None"
@@ -126,9 +126,9 @@ Module moduleFunctions
                             ' These two are module variables written directly.
                             TwoMonitors = False
                             TwoMinitorsTipdisplayed = False
-                        ElseIf Son.Length = 9 Then
-                            UsePlural = Son(7)
-                            Skin = Son(8)
+                        ElseIf fields.Length = 9 Then
+                            UsePlural = fields(7)
+                            Skin = fields(8)
                             'Version 3.0.1 - just adding Lower
                             UseLower = True
                             SearchEngine = "abbreviations"
@@ -136,45 +136,45 @@ Module moduleFunctions
                             Cap = False
                             TwoMonitors = False
                             TwoMinitorsTipdisplayed = False
-                        ElseIf Son.Length = 13 Then
+                        ElseIf fields.Length = 13 Then
                             'Version 3.4.0 - add Search Engine and FirstUse
-                            UsePlural = Son(7)
-                            Skin = Son(8)
-                            UseLower = Son(9)
-                            SearchEngine = Son(10)
-                            FirstUse = Son(11)
-                            Cap = Son(12)
+                            UsePlural = fields(7)
+                            Skin = fields(8)
+                            UseLower = fields(9)
+                            SearchEngine = fields(10)
+                            FirstUse = fields(11)
+                            Cap = fields(12)
                             TwoMonitors = False
                             TwoMinitorsTipdisplayed = False
                         Else
                             'Version 4.50
-                            UsePlural = Son(7)
-                            Skin = Son(8)
-                            UseLower = Son(9)
-                            SearchEngine = Son(10)
-                            FirstUse = Son(11)
-                            Cap = Son(12)
-                            TwoMonitors = Son(13)
-                            TwoMinitorsTipdisplayed = Son(14)
+                            UsePlural = fields(7)
+                            Skin = fields(8)
+                            UseLower = fields(9)
+                            SearchEngine = fields(10)
+                            FirstUse = fields(11)
+                            Cap = fields(12)
+                            TwoMonitors = fields(13)
+                            TwoMinitorsTipdisplayed = fields(14)
                         End If
-                        Son = Nothing
+                        fields = Nothing
                         'Get the third line
                     ElseIf i = 3 Then
                         'Get the BL Boolean variable and BLloc string
                         temp = objStreamReader.ReadLine
-                        Son = Split(temp, "><")
-                        BL = Son(0)
-                        BLloc = Son(1)
-                        Son = Nothing
+                        fields = Split(temp, "><")
+                        BL = fields(0)
+                        BLloc = fields(1)
+                        fields = Nothing
 
                         'Get the forth line
                     ElseIf i = 4 Then
                         'Get the WL Boolean variable and WLloc string
                         temp = objStreamReader.ReadLine
-                        Son = Split(temp, "><")
-                        WL = Son(0)
-                        WLloc = Son(1)
-                        Son = Nothing
+                        fields = Split(temp, "><")
+                        WL = fields(0)
+                        WLloc = fields(1)
+                        fields = Nothing
 
                         'Get the fifth line
                     ElseIf i = 5 Then
@@ -187,11 +187,11 @@ Module moduleFunctions
                     Else
                         'Read one line with one project:project name - user name and put it into projects
                         temp = objStreamReader.ReadLine
-                        Son = Split(temp, "><")
-                        Projects(0, i - 6) = Son(0)
-                        Projects(1, i - 6) = Son(1)
-                        Projects(2, i - 6) = Son(2)
-                        Son = Nothing
+                        fields = Split(temp, "><")
+                        Projects(0, i - 6) = fields(0)
+                        Projects(1, i - 6) = fields(1)
+                        Projects(2, i - 6) = fields(2)
+                        fields = Nothing
                     End If
 
                     i = i + 1
@@ -315,11 +315,11 @@ EditSettings:
                         GoTo exitLoop2
                     Else
                         temp = objStreamReader.ReadLine
-                        Son = Split(temp, ",")
-                        Projects(0, i - 4) = Son(0)
-                        Projects(1, i - 4) = Son(1)
+                        fields = Split(temp, ",")
+                        Projects(0, i - 4) = fields(0)
+                        Projects(1, i - 4) = fields(1)
                         Projects(2, i - 4) = My.Computer.FileSystem.CurrentDirectory
-                        Son = Nothing
+                        fields = Nothing
                     End If
 
                     i = i + 1
@@ -518,7 +518,7 @@ exitSettings:
             frmSaving.Show()
 
             errorNum = 711
-            Dim xxx As Integer
+            Dim position As Integer
             Dim lettLen As Short
             Dim savedDoc As String
             ' lettLen is a Short, so a document name longer than 32767 characters overflows here.
@@ -527,13 +527,13 @@ exitSettings:
             ' opened, that is the saved file's own name.
             savedDoc = If(savedDocOpened, savedFileName, doc)
             lettLen = Len(savedDoc)
-            For xxx = 0 To lettLen - 1
+            For position = 0 To lettLen - 1
                 'Update the screen and orange the label
                 Application.DoEvents()
 
-                ' Right keeps the suffix that starts at position xxx, and AscW reads its first
-                ' character. Each step therefore adds the character at position xxx.
-                savedDoc = Right(savedDoc, lettLen - xxx)
+                ' Right keeps the suffix that starts at position, and AscW reads its first
+                ' character. Each step therefore adds the character at position.
+                savedDoc = Right(savedDoc, lettLen - position)
                 errorNum = 712
                 ' The division is floating point and the result is rounded back into an Integer
                 ' with banker's rounding, so the value is not a plain right shift. For example,
@@ -542,7 +542,7 @@ exitSettings:
                 ' overflows. Later characters weigh most.
                 sig = sig / 2
                 sig = sig + AscW(savedDoc)
-            Next xxx
+            Next position
             savedDoc = vbNullString
 
             Dim tempDoc As String
@@ -558,11 +558,11 @@ exitSettings:
             ' Save the Results table as a stream
             '----------------------------
             errorNum = 715
-            Dim namer As Int32 = frmResults.tblResults.RowCount
+            Dim rowCount As Int32 = frmResults.tblResults.RowCount
             errorNum = 716
             Dim x As Int32
 
-            For x = 0 To namer - 1
+            For x = 0 To rowCount - 1
                 'Update the screen and orange the label
                 Application.DoEvents()
 
@@ -756,7 +756,7 @@ exitSettings:
         'Verify the signature of the document (Length and each letters ASCII value)
         '----------------------------------------    
         errorNum = 746
-        Dim xxx As Int16
+        Dim position As Int16
         Dim lettLen As Int16
         Dim savedDoc As String
         lettLen = (Len(doc))
@@ -764,15 +764,15 @@ exitSettings:
         ' This must stay identical to the signature loop in saveFile, down to the rounding of sig
         ' / 2. Any change makes every previously saved file fail the check. sig starts at 0 as the
         ' Integer default.
-        For xxx = 0 To lettLen - 1
+        For position = 0 To lettLen - 1
             'Update the screen and orange the label
             Application.DoEvents()
 
-            savedDoc = Right(savedDoc, lettLen - xxx)
+            savedDoc = Right(savedDoc, lettLen - position)
             errorNum = 747
             sig = sig / 2
             sig = sig + AscW(savedDoc)
-        Next xxx
+        Next position
         savedDoc = vbNullString
 
         ' On a mismatch nothing is loaded.
@@ -850,40 +850,40 @@ exitSettings:
                 'Update the screen and orange the label
                 Application.DoEvents()
 
-                Dim linesa() As String
+                Dim rowFields() As String
                 errorNum = 754
                 ' The indices follow the saveFile order: 0 AddRem, 1 Acronym, 2 DefNum, 3
                 ' DefCount, 4 Definition, 5 Source, 6 Sel, 7 Addtodb, 8 Addtoproj. A record with
                 ' fewer fields raises an index error.
-                linesa = Split(lines1(a), "@/col")
+                rowFields = Split(lines1(a), "@/col")
 
-                If linesa(2) <> "DefNumNothing" Then
+                If rowFields(2) <> "DefNumNothing" Then
                     errorNum = 755
-                    frmResults.tblResults.Item("DefNum", a).Value = linesa(2)
+                    frmResults.tblResults.Item("DefNum", a).Value = rowFields(2)
                 End If
 
-                If linesa(3) <> "DefCountNothing" Then
+                If rowFields(3) <> "DefCountNothing" Then
                     errorNum = 756
-                    frmResults.tblResults.Item("DefCount", a).Value = linesa(3)
+                    frmResults.tblResults.Item("DefCount", a).Value = rowFields(3)
                 End If
 
-                If linesa(4) <> "DefinitionNothing" Then
+                If rowFields(4) <> "DefinitionNothing" Then
                     errorNum = 757
-                    frmResults.tblResults.Item("Definition", a).Value = linesa(4)
+                    frmResults.tblResults.Item("Definition", a).Value = rowFields(4)
                 End If
                 frmResults.tblResults.Item("Definition", a).ToolTipText = "Click to edit"
 
 
                 errorNum = 758
-                If linesa(5) <> "SourceNothing" Then
+                If rowFields(5) <> "SourceNothing" Then
                     errorNum = 759
-                    frmResults.tblResults.Item("Source", a).Value = linesa(5)
+                    frmResults.tblResults.Item("Source", a).Value = rowFields(5)
                 End If
 
 
                 ' Only the text "True" restores the selection. Any other saved Sel value leaves
                 ' the cell empty and greys the definition.
-                If linesa(6) = "True" Then
+                If rowFields(6) = "True" Then
                     errorNum = 760
                     frmResults.tblResults.Item("Sel", a).Value = True
                 Else
@@ -894,10 +894,10 @@ exitSettings:
                 ' Rows with an AddRem marker are acronym header rows. Rows saved as
                 ' "AddRemNothing" are further definitions belonging to the header above them, and
                 ' their Acronym cell is locked at 941.
-                If linesa(0) <> "AddRemNothing" Then
-                    If linesa(1) <> "AcronymNothing" Then
+                If rowFields(0) <> "AddRemNothing" Then
+                    If rowFields(1) <> "AcronymNothing" Then
                         errorNum = 762
-                        frmResults.tblResults.Item("Acronym", a).Value = linesa(1)
+                        frmResults.tblResults.Item("Acronym", a).Value = rowFields(1)
                     Else
                         errorNum = 763
                         frmResults.tblResults.Item("Acronym", a).Value = ""
@@ -906,7 +906,7 @@ exitSettings:
                     AcrDefFound = AcrDefFound + 1
 
                     ' This counts header rows that carry a DefNum.
-                    If linesa(2) <> "DefNumNothing" Then
+                    If rowFields(2) <> "DefNumNothing" Then
                         errorNum = 764
                         AcrDefFoundNoDef = AcrDefFoundNoDef + 1
                     End If
@@ -921,26 +921,26 @@ exitSettings:
                     frmResults.tblResults.Item("SearchWeb", a).ToolTipText = "Click to find the definition on the WEB"
 
                     errorNum = 769
-                    Dim cbc10 As New DataGridViewComboBoxCell
-                    Dim cbc11 As New DataGridViewComboBoxCell
+                    Dim addToDbCell As New DataGridViewComboBoxCell
+                    Dim addToProjCell As New DataGridViewComboBoxCell
 
 
                     If Not Lite Then
                         errorNum = 770
-                        With cbc10
+                        With addToDbCell
                             'Add items to Combo Box
                             .Items.Add("White List")
                             .Items.Add("Black List")
                             .Items.Add("")
-                            If linesa(7) <> "AddtodbNothing" Then
-                                cbc10.Value = linesa(7)
+                            If rowFields(7) <> "AddtodbNothing" Then
+                                addToDbCell.Value = rowFields(7)
                             End If
                         End With
                         errorNum = 771
-                        frmResults.tblResults.Item("Addtodb", a) = cbc10
+                        frmResults.tblResults.Item("Addtodb", a) = addToDbCell
 
 
-                        With cbc11
+                        With addToProjCell
                             'Add items to Combo Box
                             errorNum = 772
                             Dim x3 As Int16
@@ -973,15 +973,15 @@ exitSettings:
                                 End If
                             Next
                             .Items.Add("")
-                            If linesa(8) <> "AddtoprojNothing" Then
+                            If rowFields(8) <> "AddtoprojNothing" Then
                                 errorNum = 775
                                 ' DataGridView reports a data error when a combo box cell's value
                                 ' is not among its items. A saved project that is no longer listed
                                 ' above would do that.
-                                cbc11.Value = linesa(8)
+                                addToProjCell.Value = rowFields(8)
                             End If
                             errorNum = 776
-                            frmResults.tblResults.Item("Addtoproj", a) = cbc11
+                            frmResults.tblResults.Item("Addtoproj", a) = addToProjCell
                         End With
                     Else
                         errorNum = 777
@@ -990,12 +990,12 @@ exitSettings:
 
                     Dim z As Int16
                     'Get the no of definitions under that acroynm and up the rows colors
-                    If linesa(2) <> "DefNumNothing" Then
+                    If rowFields(2) <> "DefNumNothing" Then
                         errorNum = 778
                         ' A header with DefNum n colours its own row and the next n - 1 rows. For
                         ' example, DefNum 3 colours rows a, a+1 and a+2. Those rows must exist
                         ' within the table, or the row index goes out of range.
-                        z = strToInt(linesa(2)) - 1
+                        z = strToInt(rowFields(2)) - 1
                     Else
                         z = 0
                     End If
@@ -1023,7 +1023,7 @@ exitSettings:
                     End If
 
                     'Let's see if the user chose to Cancel the AddRem
-                    If linesa(0) = "Apply" Then
+                    If rowFields(0) = "Apply" Then
                         errorNum = 781
                         frmResults.tblResults.Item("AddRem", a).Value = Apply
                     Else
@@ -1031,7 +1031,7 @@ exitSettings:
                         frmResults.tblResults.Item("AddRem", a).Value = Cancel
                         frmResults.tblResults.Item("Acronym", a).Style.ForeColor = Color.Gray
                         Dim y1 As Int16
-                        For y1 = 0 To strToInt(linesa(2)) - 1
+                        For y1 = 0 To strToInt(rowFields(2)) - 1
                             'Update the screen and orange the label
                             Application.DoEvents()
 
