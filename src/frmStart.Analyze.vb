@@ -13,8 +13,6 @@ Partial Public Class frmStart
             errorNum = 1
             userMessage = ""
             errorSeverity = 2
-            Dim iLoop, jLoop, kLoop As Integer
-            Dim Date1, Date2 As Object
             Dim matchCount As Integer
             Dim strTemp6 As String
             'first use settings
@@ -1168,7 +1166,6 @@ ContinueloopPoint1:
                             If strToInt(AcrArray(1, (Temp1 * 100) + 1)) > 0 Then
                                 For Temp2 = 1 To strToInt(AcrArray(1, (Temp1 * 100) + 1))
                                     Application.DoEvents()
-                                    Date1 = Date.Now
                                     For Temp3 = 0 To PRJfromFile.GetUpperBound(2)
                                         Application.DoEvents()
                                         ' With no project list loaded, the array has no
@@ -1214,7 +1211,6 @@ ContinueLoop123:
 ContinueLoop246:
                                     Next
 ContinueLoop247:
-                                    Date2 = Date.Now
                                 Next
                             End If
                         Next
