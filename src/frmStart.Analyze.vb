@@ -1170,7 +1170,7 @@ ContinueloopPoint1:
                                         Application.DoEvents()
                                         ' With no project list loaded, the array has no
                                         ' elements and every project line is skipped.
-                                        If PRJfromFile.Length = 0 Then GoTo ContinueLoop247 'the PRJfromFile was not created because there is no "project list" detected
+                                        If PRJfromFile.Length = 0 Then GoTo NextProjectAcronym 'the PRJfromFile was not created because there is no "project list" detected
                                         If AcrArray(0, (Temp1 * 100) + Temp2) = PRJfromFile(i, 0, Temp3) Then
                                             'As PRJfromFile is showing the combined results of all projects, a loop has to be added
                                             For Temp4 = 1 To DefMax
@@ -1186,14 +1186,14 @@ ContinueloopPoint1:
                                                             ' CR separates the sources, so one definition can
                                                             ' list several origins.
                                                             AcrArray(10 + DefMax + Temp4, (Temp1 * 100) + Temp2) = AcrArray(10 + DefMax + Temp4, (Temp1 * 100) + Temp2) + Chr(13) + Projects(0, i)
-                                                            GoTo ContinueLoop123
+                                                            GoTo NextProjectDefinition
                                                         End If
                                                     Next
                                                     matchCount = strToInt(AcrArray(3, (Temp1 * 100) + Temp2))
                                                     ' Once an acronym holds DefMax definitions, nothing
                                                     ' more is added from this project line.
                                                     If matchCount >= DefMax Then
-                                                        GoTo ContinueLoop246
+                                                        GoTo NextProjectLine
                                                     End If
                                                     ' New definitions are appended at row 11 + count,
                                                     ' with their source in the parallel row 11 + DefMax
@@ -1203,14 +1203,14 @@ ContinueloopPoint1:
                                                     AcrArray(10 + DefMax + 1 + matchCount, (Temp1 * 100) + Temp2) = Projects(0, i)
                                                     AcrArray(3, (Temp1 * 100) + Temp2) = strToInt(AcrArray(3, (Temp1 * 100) + Temp2)) + 1
                                                 Else
-                                                    GoTo ContinueLoop246
+                                                    GoTo NextProjectLine
                                                 End If
-ContinueLoop123:
+NextProjectDefinition:
                                             Next
                                         End If
-ContinueLoop246:
+NextProjectLine:
                                     Next
-ContinueLoop247:
+NextProjectAcronym:
                                 Next
                             End If
                         Next
